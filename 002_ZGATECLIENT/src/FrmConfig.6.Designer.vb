@@ -1,0 +1,82 @@
+Imports System.Windows.Forms
+
+Partial Class FrmConfig
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblZpFileName As System.Windows.Forms.Label
+    Friend WithEvents lblImp As System.Windows.Forms.Label
+    Friend WithEvents txtZPImpianto As System.Windows.Forms.TextBox
+    Friend WithEvents lblTrc As System.Windows.Forms.Label
+    Friend WithEvents txtZPTracciato As System.Windows.Forms.TextBox
+    Friend WithEvents lblAppl As System.Windows.Forms.Label
+    Friend WithEvents txtZPAppl As System.Windows.Forms.TextBox
+    Friend WithEvents lblZPAmb As System.Windows.Forms.Label
+    Friend WithEvents txtZPAmbiente As System.Windows.Forms.TextBox
+    Friend WithEvents lblZPComp As System.Windows.Forms.Label
+    Friend WithEvents txtZPCompany As System.Windows.Forms.TextBox
+    Friend WithEvents lblZPPwd As System.Windows.Forms.Label
+    Friend WithEvents txtZPPassword As System.Windows.Forms.TextBox
+    Friend WithEvents FindDir2 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents lblGRPFormato As System.Windows.Forms.Label
+    Friend WithEvents lblGRPFileAcc As System.Windows.Forms.Label
+    Friend WithEvents lblGRPFile As System.Windows.Forms.Label
+    Friend WithEvents lblFormato As System.Windows.Forms.Label
+    Friend WithEvents lblGRPPercorso As System.Windows.Forms.Label
+    Friend WithEvents lblAccumulo As System.Windows.Forms.Label
+    Friend WithEvents lblTimb As System.Windows.Forms.Label
+    Friend WithEvents lblmcadd As System.Windows.Forms.Label
+    Friend WithEvents grpOverwrite As System.Windows.Forms.GroupBox
+    Friend WithEvents rbAccoda As System.Windows.Forms.RadioButton
+    Friend WithEvents rbOverwrite As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents tvwOrg As System.Windows.Forms.TreeView
+    Public WithEvents ImageList2 As System.Windows.Forms.ImageList
+    Friend WithEvents lblZPTempo As System.Windows.Forms.Label
+    Friend WithEvents txtzpTimeout As System.Windows.Forms.TextBox
+    Friend WithEvents mnuGruppo As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents RinominaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NuovoGruppoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chkProxy As System.Windows.Forms.CheckBox
+    Friend WithEvents grpproxy As System.Windows.Forms.GroupBox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents txtprxpwd As System.Windows.Forms.TextBox
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents txtprxutente As System.Windows.Forms.TextBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents txtprxporta As System.Windows.Forms.TextBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents txtprxserver As System.Windows.Forms.TextBox
+    Friend WithEvents EliminaGruppoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents grpEmail As System.Windows.Forms.GroupBox
+    Friend WithEvents grpONEmail As System.Windows.Forms.GroupBox
+    Friend WithEvents txtEMtestoOK As System.Windows.Forms.TextBox
+    Friend WithEvents txtEMoggettoOK As System.Windows.Forms.TextBox
+    Friend WithEvents grpOFFEmail As System.Windows.Forms.GroupBox
+    Friend WithEvents txtEMtestoKo As System.Windows.Forms.TextBox
+    Friend WithEvents txtEMoggettoKo As System.Windows.Forms.TextBox
+    Friend WithEvents lblEmailDest As System.Windows.Forms.Label
+    Friend WithEvents txtEMdest As System.Windows.Forms.TextBox
+    Friend WithEvents lblEmailMit As System.Windows.Forms.Label
+    Friend WithEvents txtEMmittente As System.Windows.Forms.TextBox
+    Friend WithEvents lblEmailOKtesto As System.Windows.Forms.Label
+    Friend WithEvents lblEmailOKogg As System.Windows.Forms.Label
+    Friend WithEvents lblEmailKOtesto As System.Windows.Forms.Label
+    Friend WithEvents lblEmailKOogg As System.Windows.Forms.Label
+    Friend WithEvents grpConfEmail As System.Windows.Forms.GroupBox
+    Friend WithEvents lblEmailPort As System.Windows.Forms.Label
+    Friend WithEvents lblEmailpwd As System.Windows.Forms.Label
+    Friend WithEvents lblEmailUsers As System.Windows.Forms.Label
+    Friend WithEvents lblSMTP As System.Windows.Forms.Label
+    Friend WithEvents txtEMsmtpPORT As System.Windows.Forms.TextBox
+    Friend WithEvents txtEMsmtpPWD As System.Windows.Forms.TextBox
+    Friend WithEvents txtEMsmtpSRV As System.Windows.Forms.TextBox
+    Friend WithEvents txtEMsmtpUSER As System.Windows.Forms.TextBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents lblIntervallo As System.Windows.Forms.Label
+    Friend WithEvents lblGRPinterval As System.Windows.Forms.Label
+
+End Class
