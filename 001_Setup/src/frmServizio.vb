@@ -2,8 +2,6 @@ Imports System.IO
 Imports System.Reflection
 
 Public Class frmServizio
-    Public Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
-    Public Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
 
     Private Z_GATE As String
 
@@ -428,8 +426,8 @@ Public Class frmServizio
             Using stream As StreamReader = New StreamReader(Asm.GetManifestResourceStream(AsmName & "." & Z_GATE & ".INI"))
                 streamText = stream.ReadToEnd
             End Using
-            If Not File.Exists(DEST & "\" & Z_GATE & ".INI") Then
-                File.WriteAllText(DEST & "\" & Z_GATE & ".INI", streamText, System.Text.Encoding.Default)
+            If Not File.Exists(DEST & "\" & Z_GATE & ".ini") Then
+                File.WriteAllText(DEST & "\" & Z_GATE & ".ini", streamText, System.Text.Encoding.Default)
             End If
 
             iStream = Assembly.GetExecutingAssembly().GetManifestResourceStream(AsmName & "." & Z_GATE & ".exe")
@@ -450,13 +448,13 @@ Public Class frmServizio
 
             System.IO.File.WriteAllBytes(DEST & "\C1.C1Zip.2.dll", binDll)
 
-            WriteINIString("GLOBAL", "HTTP_PORT", txtPorta.Text, DEST & "\" & Z_GATE & ".INI")
-            WriteINIString("GLOBAL", "HTTP_IP", txtIP.Text, DEST & "\" & Z_GATE & ".INI")
+            WriteINIString("GLOBAL", "HTTP_PORT", txtPorta.Text, DEST & "\" & Z_GATE & ".ini")
+            WriteINIString("GLOBAL", "HTTP_IP", txtIP.Text, DEST & "\" & Z_GATE & ".ini")
             ' OUTPUT_PATH is always stored with a trailing "\".
             If Strings.Right(DEST, 1) = "\" Then
-                WriteINIString("GLOBAL", "OUTPUT_PATH", DEST, DEST & "\" & Z_GATE & ".INI")
+                WriteINIString("GLOBAL", "OUTPUT_PATH", DEST, DEST & "\" & Z_GATE & ".ini")
             Else
-                WriteINIString("GLOBAL", "OUTPUT_PATH", DEST & "\", DEST & "\" & Z_GATE & ".INI")
+                WriteINIString("GLOBAL", "OUTPUT_PATH", DEST & "\", DEST & "\" & Z_GATE & ".ini")
             End If
 
             If Z_GATE = "Z-GATE" Then

@@ -14,6 +14,8 @@ Partial Public Class FrmConfig
         End If
     End Sub
 
+    Private External_Index As Integer
+
     ''' <summary>
     ''' `index` is kept in External_Index to choose the node reselected after a group is deleted.
     ''' </summary>

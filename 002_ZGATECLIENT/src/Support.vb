@@ -1,7 +1,5 @@
 Imports System.IO
 Public Class Support
-    Public Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
-    Public Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
     Public Shared APP_NAME As String
     Public Shared FMT_NAME As String
     Public Shared ANA_NAME As String
@@ -35,7 +33,7 @@ Public Class Support
         esito_Letture = GetPrivateProfileString(vsSection, vsItem, vsDefault, sTDefault, 250, NomeFileINI)
         If esito_Letture > 0 Then
             ' devo prendere la sottostringa fino al null 
-            Return Left$(sTDefault, esito_Letture)
+            Return Strings.Left(sTDefault, esito_Letture)
         Else
             Return vsDefault
         End If
@@ -93,7 +91,7 @@ Public Class Support
             Dim stato As String = "-0001"
             ' Line count padded to five digits: 42 lines gives "00042", while 123456 lines gives
             ' "23456". "-0001" marks failure.
-            If File.Exists(File_Da_Inviare) Then NumRec = Right$("00000" & File.ReadAllLines(File_Da_Inviare).Count, 5)
+            If File.Exists(File_Da_Inviare) Then NumRec = Strings.Right("00000" & File.ReadAllLines(File_Da_Inviare).Count, 5)
             'faccio scorrere tutti i terminali e copio su quelli che mi interessano
 
             For i_Term = 0 To MAIN.Array_TERM.Count - 1
@@ -126,7 +124,7 @@ Public Class Support
         Try
             Dim NumRec As String = "-0001"
             Dim stato As String = "-0001"
-            If File.Exists(File_Da_Inviare) Then NumRec = Right$("00000" & File.ReadAllLines(File_Da_Inviare).Count, 5)
+            If File.Exists(File_Da_Inviare) Then NumRec = Strings.Right("00000" & File.ReadAllLines(File_Da_Inviare).Count, 5)
             'faccio scorrere tutti i terminali e copio su quelli che mi interessano
 
             For i_Term = 0 To MAIN.Array_TERM.Count - 1
@@ -177,7 +175,7 @@ Public Class Support
         Try
             Dim NumRec As String = "-0001"
             Dim stato As String = "-0001"
-            If File.Exists(File_Da_Inviare) Then NumRec = Right$("00000" & File.ReadAllLines(File_Da_Inviare).Count, 5)
+            If File.Exists(File_Da_Inviare) Then NumRec = Strings.Right("00000" & File.ReadAllLines(File_Da_Inviare).Count, 5)
             'faccio scorrere tutti i terminali e copio su quelli che mi interessano
 
             For i_Term = 0 To MAIN.Array_TERM.Count - 1
@@ -369,7 +367,7 @@ Public Class Support
             Next
             ' This is the sum over all matching terminals. If no record file is found, the result
             ' is "00000", not "-0001".
-            NumRec = Right$("00000" & nrectot, 5)
+            NumRec = Strings.Right("00000" & nrectot, 5)
 
             Return NumRec
         Catch

@@ -62,7 +62,7 @@ Public Class frmConversione
     '----------------------------------------IMPOSTA NOME DATAFILES DI DEFAULT------
 
     Me.ofd.InitialDirectory = System.IO.Path.GetDirectoryName(ZGATE_File_INI)
-    Me.ofd.FileName = GetINIString("TMB", "", "GLOBAL", System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\Z-GATE.INI")
+    Me.ofd.FileName = GetINIString("TMB", "", "GLOBAL", System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\Z-GATE.ini")
     Me.sfd.InitialDirectory = System.IO.Path.GetDirectoryName(ZGATE_File_INI)
     tb_sfd.Text = System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\" & "Converted_TMB.dat"
 

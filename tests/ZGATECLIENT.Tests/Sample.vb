@@ -1,0 +1,99 @@
+' Shared set-up for the tests: a temporary copy of stubs/sample, named in ZCLIENT.ini beside the
+' test host as the program's first-start dialog would, and a timer that answers the next modal
+' window (a MsgBox or one of the program's dialogs) while a handler waits on it.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Module Sample
+    ' The program keeps ZCLIENT.ini and Lang.ini beside the running executable: the test host's
+    ' folder for the forms opened here, the build output for ZGATECLIENT.exe run as a process.
+    Public ReadOnly ExeDir As String = Path.GetDirectoryName(Application.ExecutablePath)
+    Public ReadOnly BinDir As String = AppDomain.CurrentDomain.BaseDirectory
+
+    ''' <summary>
+    ''' Copies the sample to a new folder with OUTPUT_PATH pointing at it and returns the folder.
+    ''' </summary>
+    Public Function Prepare() As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "zg" & Guid.NewGuid().ToString("N"))
+        Dim src As String = Path.Combine(BinDir, "sample")
+        For Each f As String In Directory.GetFiles(src, "*", SearchOption.AllDirectories)
+            Dim dest As String = dir & f.Substring(src.Length)
+            Directory.CreateDirectory(Path.GetDirectoryName(dest))
+            File.Copy(f, dest)
+        Next
+        Dim ini As String = Path.Combine(dir, "Z-GATE.ini")
+        File.WriteAllText(ini, File.ReadAllText(ini).Replace(".\", dir & "/"))
+        For Each d As String In {ExeDir, BinDir}
+            File.WriteAllText(Path.Combine(d, "ZCLIENT.ini"), "[SETUP]" & vbCrLf & "Z-GATE=" & ini & vbCrLf & "WCMDG_ENABLED=N" & vbCrLf)
+        Next
+        File.Copy(Path.Combine(BinDir, "Lang.ini"), Path.Combine(ExeDir, "Lang.ini"), True)
+        MAIN.Array_TERM = Nothing
+        MAIN.Array_Gruppi = Nothing
+        Return dir
+    End Function
+
+    ''' <summary>
+    ''' Marks a terminal online (a message now) or offline (one from 2020).
+    ''' </summary>
+    Public Sub SetLastMsg(dir As String, folder As String, online As Boolean)
+        File.WriteAllText(Path.Combine(dir, folder, "LOG", "LastMsg.txt"), If(online, Now.ToString("ddMMyyyyHHmmss"), "01012020080000"))
+    End Sub
+
+    ''' <summary>
+    ''' Opens MAIN as the program does; Load reads the terminals and runs the first refresh.
+    ''' </summary>
+    Public Function OpenMain() As MAIN
+        Dim m As New MAIN
+        m.Show()
+        Application.DoEvents()
+        Return m
+    End Function
+
+    Private ReadOnly Pending As New Queue(Of Action(Of Form))
+    Private ReadOnly Seen As New HashSet(Of Form)
+    Private WithEvents Ticker As Timer
+
+    ''' <summary>
+    ''' Queues a handler for the next modal window that opens; handlers run in order.
+    ''' </summary>
+    Public Sub OnDialog(handler As Action(Of Form))
+        Pending.Enqueue(handler)
+        If Ticker Is Nothing Then
+            Ticker = New Timer With {.Interval = 100}
+        End If
+        For Each f As Form In Application.OpenForms
+            Seen.Add(f)
+        Next
+        Ticker.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Handler that clicks the button whose text is given (a MsgBox's "Yes", "OK", ...).
+    ''' </summary>
+    Public Function Click(text As String) As Action(Of Form)
+        Return Sub(f) Buttons(f).First(Function(b) b.Text.Replace("&", "") = text).PerformClick()
+    End Function
+
+    ''' <summary>
+    ''' Text of every label in a window (the message of a MsgBox).
+    ''' </summary>
+    Public Function Texts(f As Form) As String
+        Return String.Join("|", All(f).Select(Function(c) c.Text))
+    End Function
+
+    Public Function All(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(All(x)))
+    End Function
+
+    Private Function Buttons(f As Form) As IEnumerable(Of Button)
+        Return All(f).OfType(Of Button)()
+    End Function
+
+    Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Pending.Count > 0 AndAlso f.Modal AndAlso f.Visible AndAlso Seen.Add(f) Then
+                Pending.Dequeue()(f)
+            End If
+        Next
+        If Pending.Count = 0 Then Ticker.Stop()
+    End Sub
+End Module
