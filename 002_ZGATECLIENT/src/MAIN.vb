@@ -243,8 +243,8 @@ Public Class MAIN
                 End Select
             End If
 
-            ' The result code is written for every command, including when Err_Param is set.
-            Scrivi_Intmen(n_timb)
+            ' The result code is written unless Err_Param is set, which has written "-0001" already.
+            If Not Err_Param Then Scrivi_Intmen(n_timb)
             ' When WCMDG_ENABLED is "Y" and WCMDG_PATH exists, that program is started with the
             ' same two arguments after the command has run.
             If GetINIString("WCMDG_ENABLED", "", "SETUP", Path.GetDirectoryName(Application.ExecutablePath) & "\ZCLIENT.ini") = "Y" Then

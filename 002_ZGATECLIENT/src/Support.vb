@@ -235,7 +235,7 @@ Public Class Support
 
             If MAIN.Array_TERM(i_Term).Nr_Term = N_TERM Or N_TERM = "0000" Then
                 If Directory.Exists(MAIN.Array_TERM(i_Term).Path) Then
-                    Cancella(MAIN.Array_TERM(i_Term).Path & "command.cmd", "SETPAR [AccessControl]" & vbTab & vbTab & "Enabled=0" & vbCrLf & "DEL USERS.TXT" & vbCrLf & "DEL CARDS.TXT" & vbCrLf & "DEL CARDRNGE.TXT")
+                    Cancella(MAIN.Array_TERM(i_Term).Path & "command.cmd", "SETPAR [AccessControl]" & vbTab & vbTab & "Enabled=0" & vbCrLf & "DEL USERS.TXT" & vbCrLf & "DEL CARDS.TXT" & vbCrLf & "DEL CARDRNGE.TXT" & vbCrLf)
                 Else
                     ' messaggio is only set when a folder is missing. Otherwise it keeps the
                     ' caller's value.

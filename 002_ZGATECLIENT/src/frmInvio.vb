@@ -811,7 +811,7 @@ Public Class frmInvio
             .Title = "Percorso file"
 
             .ShowDialog()
-            If Len(.FileName) > 0 And .FileName <> "*.*" Then
+            If Len(.FileName) > 0 And .FileName <> "*.dat" Then
 
                 Select Case Tipo_Invio
                     Case "ANA"

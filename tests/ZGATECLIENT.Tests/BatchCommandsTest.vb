@@ -1,0 +1,59 @@
+' Batch mode results and commands, the Salva File dialog of frmInvio, and the SQL Server
+' instance list of FrmConfig's Z-PORTAL tab.
+Public Class BatchCommandsTest
+    Private ReadOnly Dir As String = Sample.Prepare()
+
+    Private Function Batch(ParamArray args As String()) As String
+        Dim p As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Sample.BinDir, "ZGATECLIENT.exe") & """ " & String.Join(" ", args)) With {.UseShellExecute = False})
+        Assert.True(p.WaitForExit(60000))
+        Return File.ReadAllText(Path.Combine(Sample.BinDir, "intmen.ret"))
+    End Function
+
+    <Fact>
+    Public Sub BatchParameterThatCannotBeResolvedReportsFailure()
+        Assert.Equal("-0001", Batch("-N0002", "-T" & Path.Combine(Dir, "nessuno.txt")))
+        ' Quoted: Mono reads a backslash outside quotes in the arguments as an escape.
+        Assert.Equal("-0001", Batch("-N0000", """-Rnessuna\cartella\out.txt"""))
+    End Sub
+
+    <Fact>
+    Public Sub BatchDeleteEmployeesEndsItsLastCommandLine()
+        Assert.Equal("00000", Batch("-N0002", "-K"))
+        Assert.Equal("00000", Batch("-N0002", "-GD"))
+        Dim cmd() As String = File.ReadAllLines(Path.Combine(Dir, "TERM2", "command.cmd"))
+        Assert.Equal({"DEL CARDRNGE.TXT", "DEL REASONS.TXT"}, cmd.Skip(cmd.Length - 2))
+    End Sub
+
+    <Fact>
+    Public Sub SalvaFileCancelledWritesNoFile()
+        Dim nome As String = Path.Combine(Environment.CurrentDirectory, "*.dat")
+        File.Delete(nome)
+        Using m As MAIN = Sample.OpenMain()
+            Sample.OnDialog(Sub(f)
+                                Dim frm As frmInvio = f
+                                frm.btnNuovo.PerformClick()
+                                frm.txtCodG.Text = "5"
+                                frm.txtDescG.Text = "FERIE"
+                                frm.btnSalva.PerformClick()
+                                frm.btnSalvaFile.PerformClick()
+                                frm.cmdAnnulla.PerformClick()
+                            End Sub)
+            Sample.OnDialog(Sample.Click("Cancel"))
+            m.SendToolStripMenuItem1.PerformClick()
+        End Using
+        Assert.Null(Sample.HandlerError)
+        Assert.False(File.Exists(nome))
+    End Sub
+
+    <Fact>
+    Public Sub SqlInstanceListOpensEmptyAndStaysEditable()
+        Using m As MAIN = Sample.OpenMain(), frm As New FrmConfig(0)
+            frm.Show()
+            frm.tbcParametri.SelectedTab = frm.TabPage3
+            frm.cmbInstance.Text = "SERVER\ISTANZA"
+            frm.cmbInstance.DroppedDown = True
+            Assert.Equal(0, frm.cmbInstance.Items.Count)
+            Assert.Equal("SERVER\ISTANZA", frm.cmbInstance.Text)
+        End Using
+    End Sub
+End Class
