@@ -25,9 +25,10 @@ Public Module Sample
         For Each d As String In {ExeDir, BinDir}
             File.WriteAllText(Path.Combine(d, "ZCLIENT.ini"), "[SETUP]" & vbCrLf & "Z-GATE=" & ini & vbCrLf & "WCMDG_ENABLED=N" & vbCrLf)
         Next
-        File.Copy(Path.Combine(BinDir, "Lang.ini"), Path.Combine(ExeDir, "Lang.ini"), True)
+        If Path.Combine(BinDir, "Lang.ini") <> Path.Combine(ExeDir, "Lang.ini") Then File.Copy(Path.Combine(BinDir, "Lang.ini"), Path.Combine(ExeDir, "Lang.ini"), True)
         MAIN.Array_TERM = Nothing
         MAIN.Array_Gruppi = Nothing
+        HandlerError = Nothing
         Return dir
     End Function
 
@@ -48,17 +49,21 @@ Public Module Sample
         Return m
     End Function
 
+    Public HandlerError As Exception
     Private ReadOnly Pending As New Queue(Of Action(Of Form))
     Private ReadOnly Seen As New HashSet(Of Form)
     Private WithEvents Ticker As Timer
+    Private TickerThread As Threading.Thread
 
     ''' <summary>
     ''' Queues a handler for the next modal window that opens; handlers run in order.
     ''' </summary>
     Public Sub OnDialog(handler As Action(Of Form))
         Pending.Enqueue(handler)
-        If Ticker Is Nothing Then
+        ' A Forms timer ticks only in its own thread's message loop, and xunit may change thread.
+        If Ticker Is Nothing OrElse TickerThread IsNot Threading.Thread.CurrentThread Then
             Ticker = New Timer With {.Interval = 100}
+            TickerThread = Threading.Thread.CurrentThread
         End If
         For Each f As Form In Application.OpenForms
             Seen.Add(f)
@@ -77,7 +82,9 @@ Public Module Sample
     ''' Text of every label in a window (the message of a MsgBox).
     ''' </summary>
     Public Function Texts(f As Form) As String
-        Return String.Join("|", All(f).Select(Function(c) c.Text))
+        ' Mono draws a MsgBox's message itself, from a private field.
+        Dim msg = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return String.Join("|", All(f).Select(Function(c) c.Text).Concat({If(msg?.GetValue(f), "")}))
     End Function
 
     Public Function All(c As Control) As IEnumerable(Of Control)
@@ -91,7 +98,19 @@ Public Module Sample
     Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Pending.Count > 0 AndAlso f.Modal AndAlso f.Visible AndAlso Seen.Add(f) Then
-                Pending.Dequeue()(f)
+                ' Run from the window's message loop, not inside the tick: the timer does not tick
+                ' again until its handler returns, and a handler may open the next dialog.
+                Dim handler As Action(Of Form) = Pending.Dequeue()
+                f.BeginInvoke(Sub()
+                                  Try
+                                      handler(f)
+                                  Catch ex As Exception
+                                      ' An exception escaping here would end the test host: record
+                                      ' it and close the window so the test fails on HandlerError.
+                                      HandlerError = ex
+                                      f.Close()
+                                  End Try
+                              End Sub)
             End If
         Next
         If Pending.Count = 0 Then Ticker.Stop()

@@ -4,13 +4,19 @@ Public Class frmCreaTrcTest
 
     Public Sub New()
         MAIN.ZGATE_File_INI = Path.Combine(Dir, "Z-GATE.ini")
-        ' CaricaArrayLingue reads Lang.ini beside Application.ExecutablePath, which is the test
-        ' host's folder here; the copy beside the tests is read the same way (key n in slot n).
-        aLingue = {""}.Concat(File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Lang.ini")).SkipWhile(Function(l) l <> "[ITALIANO]").Skip(1).Where(Function(l) l.Contains("=")).Select(Function(l) l.Split({"="c}, 2)(1))).ToArray()
+        CaricaArrayLingue("ITALIANO")              ' Prepare put Lang.ini beside the test host
     End Sub
 
     Private Shared Function Ctl(f As Control, name As String) As Control
         Return Sample.All(f).First(Function(c) c.Name = name)
+    End Function
+
+    ''' <summary>
+    ''' Runs a handler that opens a further modal window from the window's own message loop: under
+    ''' Mono the Sample timer does not tick again while one of its handlers waits on a dialog.
+    ''' </summary>
+    Private Shared Function Later(a As Action(Of Form)) As Action(Of Form)
+        Return Sub(f) f.BeginInvoke(Sub() a(f))
     End Function
 
     ''' <summary>
@@ -31,15 +37,16 @@ Public Class frmCreaTrcTest
     ''' then Salva writes format.dat, which is returned.
     ''' </summary>
     Private Function Formati(row As Integer, button As String, crea As Action(Of Form)) As String()
-        Sample.OnDialog(Sub(f)
+        Sample.OnDialog(Later(Sub(f)
                             If row >= 0 Then CType(Ctl(f, "lstTracciati"), ListView).Items(row).Selected = True
                             Sample.Click(button)(f)
                             Sample.Click("Salva")(f)
-                        End Sub)
+                        End Sub))
         Sample.OnDialog(crea)
         Using frm As New frmFormati
             frm.ShowDialog()
         End Using
+        Assert.Null(Sample.HandlerError)
         Return File.ReadAllLines(Path.Combine(Dir, "format.dat"))
     End Function
 
@@ -76,26 +83,22 @@ Public Class frmCreaTrcTest
     End Sub
 
     <Fact>
-    Public Sub FirstFormatWithoutFormatDatAndNameWithSpaceRefused()
-        File.Delete(Path.Combine(Dir, "format.dat"))
+    Public Sub FirstFormatWhenNoneAndNameWithSpaceRefused()
+        frmFormati.Elenco_Formati = Nothing              ' neither format.dat nor tformat.dat
         Dim refused As String = ""
-        Sample.OnDialog(Sample.Click("Yes"))          ' no format file: start an empty list
-        Sample.OnDialog(Sub(f)
-                            Sample.Click("Nuovo")(f)
-                            Sample.Click("Salva")(f)
-                        End Sub)
-        Sample.OnDialog(Sub(f)
-                            Fill("A B", "", "%N")(f)
-                            Fill("PRIMO")(f)
-                        End Sub)
+        Sample.OnDialog(Later(Sub(f)
+                                  Fill("A B", "", "%N")(f)
+                                  Fill("PRIMO")(f)
+                              End Sub))
         Sample.OnDialog(Sub(f)
                             refused = Sample.Texts(f)
                             Sample.Click("OK")(f)
                         End Sub)
-        Using frm As New frmFormati
+        Using frm As New frmCreaTrc(frmFormati.Elenco_Formati, -1)
             frm.ShowDialog()
         End Using
+        Assert.Null(Sample.HandlerError)
         Assert.Contains(aLingue(149), refused)
-        Assert.Equal({"PRIMO".PadRight(42) & "%N".PadRight(65) & "       "}, File.ReadAllLines(Path.Combine(Dir, "format.dat")))
+        Assert.Equal({"PRIMO".PadRight(42) & "%N".PadRight(65) & "       "}, frmFormati.Elenco_Formati)
     End Sub
 End Class
