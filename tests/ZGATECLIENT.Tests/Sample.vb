@@ -48,6 +48,18 @@ Public Module Sample
         Return m
     End Function
 
+    ''' <summary>
+    ''' Unlocks MAIN's configuration menus through File > Password, as a user would.
+    ''' </summary>
+    Public Sub Unlock(m As MAIN)
+        File.AppendAllText(Path.Combine(ExeDir, "ZCLIENT.ini"), "PASSWORD=pw" & vbCrLf)
+        OnDialog(Sub(f)
+                     All(f).First(Function(c) c.Name = "txtPWD").Text = "pw"
+                     Click("OK")(f)
+                 End Sub)
+        m.PasswordToolStripMenuItem.PerformClick()
+    End Sub
+
     Private ReadOnly Pending As New Queue(Of Action(Of Form))
     Private ReadOnly Seen As New HashSet(Of Form)
     Private WithEvents Ticker As Timer
