@@ -1,0 +1,77 @@
+' Jobs 6-7: Utilità > Conversione File (frmConversione, MAIN's default instance) with the sample's
+' formats and "Native X1", and File > Elenco Formati (frmFormati) deleting a format.
+Public Class ConversioneFormatiTest
+    Private ReadOnly Dir As String = Sample.Prepare()
+
+    Private Shared Function Ctl(f As Control, name As String) As Control
+        Return Sample.All(f).First(Function(c) c.Name = name)
+    End Function
+
+    ''' <summary>
+    ''' Converts the lines from one format to another in the open frmConversione; returns the output.
+    ''' </summary>
+    Private Function Converti(f As Form, da As String, a As String, ParamArray lines() As String) As String()
+        Dim input As String = Path.Combine(Dir, da & ".in"), output As String = Path.Combine(Dir, a & ".out")
+        File.WriteAllLines(input, lines)
+        CType(Ctl(f, "cb_format_input"), ComboBox).SelectedItem = da
+        CType(Ctl(f, "cb_format_export"), ComboBox).SelectedItem = a
+        Ctl(f, "tb_sfd").Text = output
+        Ctl(f, "tb_ofd").Text = input
+        CType(Ctl(f, "btn_export"), Button).PerformClick()
+        Return File.ReadAllLines(output)
+    End Function
+
+    <Fact>
+    Public Sub ConvertsBetweenSampleFormatsAndNativeX1()
+        Dim accessi() As String = Nothing, nativo() As String = Nothing, rilev() As String = Nothing
+        Using m As MAIN = Sample.OpenMain()
+            Sample.OnDialog(Sub(f)
+                                accessi = Converti(f, "RILEV", "ACCESSI", "150324 0830 00001234 E", "160324 1745 00000077 U")
+                                nativo = Converti(f, "ACCESSI", "Native X1", accessi)
+                                ' A native record of code 03 (check-in before the first alarm) is dropped.
+                                rilev = Converti(f, "Native X1", "RILEV", nativo.Concat({"20240316,180000,1,,00000077,03,0,1,"}).ToArray())
+                                CType(Ctl(f, "btn_exit"), Button).PerformClick()
+                            End Sub)
+            m.ConversioneFileToolStripMenuItem.PerformClick()
+        End Using
+        ZGATECLIENT.My.MyProject.Forms.frmConversione = Nothing
+        Assert.Equal({"0000000012341503202408301", "0000000000771603202417452"}, accessi)
+        Assert.Equal({"20240315,083000,1,,00001234,00,0,1,", "20240316,174500,0,,00000077,00,0,1,"}, nativo)
+        Assert.Equal({"150324 0830 00001234 E", "160324 1745 00000077 U"}, rilev)
+    End Sub
+
+    ''' <summary>
+    ''' Opens frmFormati from MAIN (unlocked by the password), deletes row, answers the
+    ''' confirmations and Salva; returns format.dat.
+    ''' </summary>
+    Private Function Elimina(row As Integer, ParamArray risposte() As String) As String()
+        Using m As MAIN = Sample.OpenMain()
+            Sample.Unlock(m)
+            ' Run from the form's message loop, not inside the answering timer's Tick (Mono does
+            ' not fire a timer again while its Tick runs), so the confirmations get answered.
+            Sample.OnDialog(Sub(f) f.BeginInvoke(New Action(Sub()
+                                                                CType(Ctl(f, "lstTracciati"), ListView).Items(row).Selected = True
+                                                                Sample.Click(aLingue(99))(f)
+                                                                Sample.Click(aLingue(3))(f)
+                                                            End Sub)))
+            For Each r As String In risposte
+                Sample.OnDialog(Sample.Click(r))
+            Next
+            m.FormatiMenuItem.PerformClick()
+        End Using
+        Return File.ReadAllLines(Path.Combine(Dir, "format.dat"))
+    End Function
+
+    <Fact>
+    Public Sub DeletedFormatLeavesFormatDat()
+        Dim before() As String = File.ReadAllLines(Path.Combine(Dir, "format.dat"))
+        Assert.Equal({before(0)}, Elimina(1, "Yes"))
+    End Sub
+
+    <Fact>
+    Public Sub AccessiIsDeletedOnlyAfterTheSecondWarning()
+        Dim before() As String = File.ReadAllLines(Path.Combine(Dir, "format.dat"))
+        Assert.Equal(before, Elimina(0, "Yes", "No"))
+        Assert.Equal({before(1)}, Elimina(0, "Yes", "Yes"))
+    End Sub
+End Class
