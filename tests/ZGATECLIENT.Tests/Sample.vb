@@ -29,6 +29,7 @@ Public Module Sample
         MAIN.Array_TERM = Nothing
         MAIN.Array_Gruppi = Nothing
         HandlerError = Nothing
+        Pending.Clear()
         Return dir
     End Function
 
@@ -48,6 +49,18 @@ Public Module Sample
         Application.DoEvents()
         Return m
     End Function
+
+    ''' <summary>
+    ''' Unlocks MAIN's configuration menus through File > Password, as a user would.
+    ''' </summary>
+    Public Sub Unlock(m As MAIN)
+        File.AppendAllText(Path.Combine(ExeDir, "ZCLIENT.ini"), "PASSWORD=pw" & vbCrLf)
+        OnDialog(Sub(f)
+                     All(f).First(Function(c) c.Name = "txtPWD").Text = "pw"
+                     Click("OK")(f)
+                 End Sub)
+        m.PasswordToolStripMenuItem.PerformClick()
+    End Sub
 
     Public HandlerError As Exception
     Private ReadOnly Pending As New Queue(Of Action(Of Form))

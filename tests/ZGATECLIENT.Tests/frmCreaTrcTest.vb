@@ -12,14 +12,6 @@ Public Class frmCreaTrcTest
     End Function
 
     ''' <summary>
-    ''' Runs a handler that opens a further modal window from the window's own message loop: under
-    ''' Mono the Sample timer does not tick again while one of its handlers waits on a dialog.
-    ''' </summary>
-    Private Shared Function Later(a As Action(Of Form)) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(Sub() a(f))
-    End Function
-
-    ''' <summary>
     ''' Handler for frmCreaTrc: fills name, description, mask, entry and exit codes, then Salva.
     ''' </summary>
     Private Shared Function Fill(ParamArray v() As String) As Action(Of Form)
@@ -37,11 +29,11 @@ Public Class frmCreaTrcTest
     ''' then Salva writes format.dat, which is returned.
     ''' </summary>
     Private Function Formati(row As Integer, button As String, crea As Action(Of Form)) As String()
-        Sample.OnDialog(Later(Sub(f)
+        Sample.OnDialog(Sub(f)
                             If row >= 0 Then CType(Ctl(f, "lstTracciati"), ListView).Items(row).Selected = True
                             Sample.Click(button)(f)
                             Sample.Click("Salva")(f)
-                        End Sub))
+                        End Sub)
         Sample.OnDialog(crea)
         Using frm As New frmFormati
             frm.ShowDialog()
@@ -86,10 +78,10 @@ Public Class frmCreaTrcTest
     Public Sub FirstFormatWhenNoneAndNameWithSpaceRefused()
         frmFormati.Elenco_Formati = Nothing              ' neither format.dat nor tformat.dat
         Dim refused As String = ""
-        Sample.OnDialog(Later(Sub(f)
+        Sample.OnDialog(Sub(f)
                                   Fill("A B", "", "%N")(f)
                                   Fill("PRIMO")(f)
-                              End Sub))
+                              End Sub)
         Sample.OnDialog(Sub(f)
                             refused = Sample.Texts(f)
                             Sample.Click("OK")(f)
