@@ -1,21 +1,3 @@
-' frmInvio, FrmInvio2 and frmInvioGRP shown from MAIN as its menus show them.
-Friend Module Dialogs
-    ''' <summary>
-    ''' Runs a handler after the timer tick: Mono does not fire a timer again while its tick runs,
-    ''' so the modal windows the handler opens would get no handler.
-    ''' </summary>
-    Public Function Later(handler As Action(Of Form)) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(Sub() handler(f))
-    End Function
-
-    ''' <summary>
-    ''' The text of a MsgBox: Mono draws it on the window rather than in a label.
-    ''' </summary>
-    Public Function Message(f As Form) As String
-        Return CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
-    End Function
-End Module
-
 Public Class InvioTest
     Private ReadOnly Dir As String = Sample.Prepare()
 
@@ -57,7 +39,7 @@ Public Class InvioTest
         Using m As MAIN = Sample.OpenMain()
             For Each k In kinds
                 Dim saved As String = Path.Combine(Dir, k.Item1 & ".dat"), sent As String = "", before() As String = Nothing, after() As String = Nothing
-                Sample.OnDialog(Later(Sub(f)
+                Sample.OnDialog(Sub(f)
                                           Dim d = CType(f, frmInvio)
                                           d.btnNuovo.PerformClick()
                                           k.Item2(d)
@@ -67,9 +49,9 @@ Public Class InvioTest
                                           d.btnLeggiFile.PerformClick()
                                           after = Rows(d)
                                           d.cmdAnnulla.PerformClick()
-                                      End Sub))
+                                      End Sub)
                 Sample.OnDialog(Sub(f)
-                                    sent = Message(f)
+                                    sent = Sample.Message(f)
                                     Sample.Click("OK")(f)
                                 End Sub)
                 Sample.OnDialog(FileDialog(saved, "Save"))
@@ -94,13 +76,13 @@ Public Class InvioTest
         Dim shown As New List(Of String)
         Using m As MAIN = Sample.OpenMain()
             For Each tipo In {"DEL_ANA", "DEL_CAU", "DEL_ALA", "DEL_HOL", "REC", "AZZ", "DEL_CAU"}
-                Sample.OnDialog(Later(Sub(f)
+                Sample.OnDialog(Sub(f)
                                           Dim d = CType(f, FrmInvio2)
                                           d.DateTimePicker1.Value = New Date(2024, 3, 1)
                                           d.cmdInvia.PerformClick()
-                                      End Sub))
+                                      End Sub)
                 Sample.OnDialog(Sub(f)
-                                    shown.Add(Message(f))
+                                    shown.Add(Sample.Message(f))
                                     Sample.Click("OK")(f)
                                 End Sub)
                 ' The last one goes to all terminals (index 0) and finds no TERM2 folder; the others to TERM1.
@@ -123,7 +105,7 @@ Public Class InvioTest
         Directory.CreateDirectory(Path.GetDirectoryName(marker))
         Dim states As New List(Of String)
         Using m As MAIN = Sample.OpenMain()
-            Sample.OnDialog(Later(Sub(f)
+            Sample.OnDialog(Sub(f)
                                       Dim d = CType(f, frmInvioGRP)
                                       d.tvwGRP.SelectedNode = d.tvwGRP.Nodes("REPARTO1")
                                       d.cmdInvia.PerformClick()
@@ -131,7 +113,7 @@ Public Class InvioTest
                                       d.cmdInvia.PerformClick()
                                       states.Add(File.Exists(marker) & d.tvwGRP.Nodes("REPARTO1").ImageIndex)
                                       d.cmdAnnulla.PerformClick()
-                                  End Sub))
+                                  End Sub)
             Sample.OnDialog(Sample.Click("Yes"))              ' stop sending to the portal?
             Sample.OnDialog(Sample.Click("OK"))
             Sample.OnDialog(Sample.Click("OK"))

@@ -8,14 +8,14 @@ Public Class ParametriServizioTest
         File.Delete(zclient)
         WriteINIString("LANGUAGE", Nothing, Nothing, lang)
         Dim refused As String = ""
-        Sample.OnDialog(Later(Sub(f)
+        Sample.OnDialog(Sub(f)
                             Dim d = CType(f, frmParametri)
                             d.btnSave.PerformClick()
                             d.txtZGATE.Text = ini
                             d.btnSave.PerformClick()
-                        End Sub))
+                        End Sub)
         Sample.OnDialog(Sub(f)
-                            refused = Message(f)
+                            refused = Sample.Message(f)
                             Sample.Click("OK")(f)
                         End Sub)
         Using m As MAIN = Sample.OpenMain()
@@ -31,7 +31,7 @@ Public Class ParametriServizioTest
     Public Sub ServiceSettingsAreSavedOnYesAndTheSameTcpPortRefused()
         Dim ini As String = Path.Combine(Sample.Prepare(), "Z-GATE.ini")
         Dim refused As String = ""
-        Sample.OnDialog(Later(Sub(f)
+        Sample.OnDialog(Sub(f)
                             Dim d = CType(f, frmServizio)
                             d.txtPorta.Text = "8081"
                             d.txtIP.Text = "0.0.0.0"
@@ -44,9 +44,9 @@ Public Class ParametriServizioTest
                             d.txtWCMDTIME.Text = "3"
                             d.cmdSalva.PerformClick()
                             d.cmdAnnulla.PerformClick()
-                        End Sub))
+                        End Sub)
         Sample.OnDialog(Sub(f)
-                            refused = Message(f) & "|" & GetINIString("HTTP_PORT", "", "GLOBAL", ini)
+                            refused = Sample.Message(f) & "|" & GetINIString("HTTP_PORT", "", "GLOBAL", ini)
                             Sample.Click("OK")(f)
                         End Sub)
         Sample.OnDialog(Sample.Click("Yes"))

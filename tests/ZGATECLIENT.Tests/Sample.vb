@@ -95,9 +95,14 @@ Public Module Sample
     ''' Text of every label in a window (the message of a MsgBox).
     ''' </summary>
     Public Function Texts(f As Form) As String
-        ' Mono draws a MsgBox's message itself, from a private field.
-        Dim msg = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Return String.Join("|", All(f).Select(Function(c) c.Text).Concat({If(msg?.GetValue(f), "")}))
+        Return String.Join("|", All(f).Select(Function(c) c.Text).Concat({Message(f)}))
+    End Function
+
+    ''' <summary>
+    ''' The text of a MsgBox: Mono draws it on the window rather than in a label.
+    ''' </summary>
+    Public Function Message(f As Form) As String
+        Return CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f))
     End Function
 
     Public Function All(c As Control) As IEnumerable(Of Control)
