@@ -3,12 +3,6 @@
 Public Class BatchCommandsTest
     Private ReadOnly Dir As String = Sample.Prepare()
 
-    Private Function Batch(ParamArray args As String()) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Sample.BinDir, "ZGATECLIENT.exe") & """ " & String.Join(" ", args)) With {.UseShellExecute = False})
-        Assert.True(p.WaitForExit(60000))
-        Return File.ReadAllText(Path.Combine(Sample.BinDir, "intmen.ret"))
-    End Function
-
     <Fact>
     Public Sub BatchParameterThatCannotBeResolvedReportsFailure()
         Assert.Equal("-0001", Batch("-N0002", "-T" & Path.Combine(Dir, "nessuno.txt")))

@@ -41,6 +41,15 @@ Public Module Sample
     End Sub
 
     ''' <summary>
+    ''' Runs ZGATECLIENT.exe in batch mode as its callers do and returns what it wrote to intmen.ret.
+    ''' </summary>
+    Public Function Batch(ParamArray args As String()) As String
+        Dim p As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(BinDir, "ZGATECLIENT.exe") & """ " & String.Join(" ", args)) With {.UseShellExecute = False})
+        Assert.True(p.WaitForExit(60000))
+        Return File.ReadAllText(Path.Combine(BinDir, "intmen.ret"))
+    End Function
+
+    ''' <summary>
     ''' Opens MAIN as the program does; Load reads the terminals and runs the first refresh.
     ''' </summary>
     Public Function OpenMain() As MAIN

@@ -28,12 +28,6 @@ Public Class StartTest
         Assert.Equal("", RicercaParametriINI("00:11:22:33:44:02", "NO_SUCH_KEY", "REPARTO1", ini))
     End Sub
 
-    Private Function Batch(ParamArray args As String()) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Sample.BinDir, "ZGATECLIENT.exe") & """ " & String.Join(" ", args)) With {.UseShellExecute = False})
-        Assert.True(p.WaitForExit(60000))
-        Return File.ReadAllText(Path.Combine(Sample.BinDir, "intmen.ret"))
-    End Function
-
     <Fact>
     Public Sub BatchSendsEmployeesToOneTerminal()
         Dim dir As String = Sample.Prepare()
