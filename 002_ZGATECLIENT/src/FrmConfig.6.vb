@@ -144,7 +144,7 @@ Partial Public Class FrmConfig
                                 If values.Count > 2 Then
                                     TB2 = ""
                                     For j = 1 To values.Count - 1
-                                        TB2 = TB2 & values(j)
+                                        TB2 = TB2 & IIf(j > 1, "=", "") & values(j)
                                     Next
                                     WriteINIString(UCase(e.Label), values(0), TB2, ZGATE_File_INI)
                                 End If
@@ -164,11 +164,17 @@ Partial Public Class FrmConfig
                 cmbGruppo.Items.Clear()
                 Carica_Formati2(cmbGruppo, Array_Gruppi)
             End If
-            ' Terminals are moved to the renamed group by rewriting GROUP in their own section.
-            ' The match against the old name is case-sensitive.
+            ' Terminals are moved to the renamed group by rewriting GROUP in their own section and
+            ' in Array_TERM. The match against the old name is case-sensitive.
             For k = 0 To Array_TERM.Count - 1
-                If Array_TERM(k).Group = e.Node.Text Then WriteINIString(Array_TERM(k).Mac_Address, "GROUP", UCase(e.Label), ZGATE_File_INI)
+                If Array_TERM(k).Group = e.Node.Text Then
+                    WriteINIString(Array_TERM(k).Mac_Address, "GROUP", UCase(e.Label), ZGATE_File_INI)
+                    Array_TERM(k).Group = UCase(e.Label)
+                End If
             Next
+            ' The renamed section now stands last in Array_Gruppi, so the tree is rebuilt for its
+            ' "grpN" keys to match the sections again, with the renamed group selected.
+            OutList(tvwOrg, "grp" & Array.IndexOf(Array_Gruppi, UCase(e.Label)), Array_Gruppi)
             ' Mid(..., 4) drops the three-letter prefix, so "grp2" loads item "2" as a group and
             ' "ter5" loads item "5" as a terminal.
             LoadData(Mid(tvwOrg.SelectedNode.Name, 4), IIf(Microsoft.VisualBasic.Left(tvwOrg.SelectedNode.Name, 3) = "grp", True, False))
@@ -220,6 +226,9 @@ ErrorHandler:
     End Sub
 
     Private Sub tvwOrg_NodeMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles tvwOrg.NodeMouseClick
+        ' Any click, right-click included, selects the node, so Save, Rename and Delete act on
+        ' the node whose data is shown.
+        tvwOrg.SelectedNode = e.Node
         LoadData(Mid(e.Node.Name, 4), IIf(Microsoft.VisualBasic.Left(e.Node.Name, 3) = "grp", True, False))
     End Sub
 
@@ -238,8 +247,9 @@ ErrorHandler:
     Private Sub NuovoGruppoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NuovoGruppoToolStripMenuItem.Click
         Dim num As Integer = 1
         Dim retvalue As Integer = 0
-        ' The suffix is one more than the number of children containing "GROUP_". With GROUP_1 and
-        ' GROUP_2 present, the new group is GROUP_3.
+        ' The suffix is one more than the number of children containing "GROUP_", raised past any
+        ' name already in use. With GROUP_1 and GROUP_2 present, the new group is GROUP_3; with
+        ' GROUP_2 alone, left after GROUP_1 was deleted, it is GROUP_3 too.
         If (tvwOrg.Nodes.Count > 0) Then
             For Each lNode As TreeNode In tvwOrg.Nodes(0).Nodes
                 If lNode.Text.Contains("GROUP_") Then
@@ -247,6 +257,9 @@ ErrorHandler:
                 End If
             Next
         End If
+        While Array_Gruppi.Contains("GROUP_" & num.ToString)
+            num += 1
+        End While
         ' The node key uses Array_Gruppi.Count, so the group list must already be loaded.
         Dim nd As TreeNode = tvwOrg.Nodes(0).Nodes.Add("grp" & Array_Gruppi.Count.ToString, "GROUP_" & num.ToString)
         WriteINIString("GROUP_" & num.ToString, "GROUP_PATH", GetINIString("OUTPUT_PATH", "", "GLOBAL", ZGATE_File_INI) & "GROUP_" & num.ToString & "\", ZGATE_File_INI)

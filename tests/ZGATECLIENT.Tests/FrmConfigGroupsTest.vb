@@ -1,0 +1,72 @@
+Imports System.Reflection
+
+' FrmConfig (Configurazione Terminali) as MAIN opens it: tree clicks, Save, rename and new group.
+Public Class FrmConfigGroupsTest
+    Private ReadOnly Dir As String = Sample.Prepare()
+    Private ReadOnly Ini As String = Path.Combine(Dir, "Z-GATE.ini")
+
+    Public Sub New()
+        MAIN.ZGATE_File_INI = Ini
+    End Sub
+
+    ''' <summary>
+    ''' Opens FrmConfig(0) from MAIN with ShowDialog, runs the steps once it is shown, then closes it.
+    ''' </summary>
+    Private Sub Config(steps As Action(Of FrmConfig))
+        Using m As MAIN = Sample.OpenMain()
+            Using frm As New FrmConfig(0)
+                AddHandler frm.Shown, Sub()
+                                          steps(frm)
+                                          frm.Close()
+                                      End Sub
+                frm.ShowDialog(m)
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Clicks the node with this text as the user would: a left click selects it first.
+    ''' </summary>
+    Private Shared Sub ClickNode(t As TreeView, text As String, Optional button As MouseButtons = MouseButtons.Left)
+        Dim n As TreeNode = {t.Nodes(0)}.Concat(t.Nodes(0).Nodes.Cast(Of TreeNode)).SelectMany(Function(x) {x}.Concat(x.Nodes.Cast(Of TreeNode))).First(Function(x) x.Text = text)
+        If button = MouseButtons.Left Then t.SelectedNode = n
+        GetType(TreeView).GetMethod("OnNodeMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New TreeNodeMouseClickEventArgs(n, button, 1, 0, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub RightClickedGroupIsSavedWithItsNewPath()
+        Dim newPath As String = Path.Combine(Dir, "NUOVO") & "/"
+        Config(Sub(f)
+                   ClickNode(f.tvwOrg, "Ingresso")
+                   ClickNode(f.tvwOrg, "REPARTO1", MouseButtons.Right)
+                   f.txtPercorso.Text = newPath
+                   Sample.OnDialog(Sample.Click("OK"))
+                   f.cmdSalva.PerformClick()
+               End Sub)
+        Assert.Equal("0001", GetINIString("TERM_NR", "", "00:11:22:33:44:01", Ini))
+        Assert.Equal(newPath, GetINIString("OUTPUT_PATH", "", "REPARTO1", Ini))
+        Assert.Equal(newPath & "REPARTO1\", GetINIString("GROUP_PATH", "", "REPARTO1", Ini))
+    End Sub
+
+    <Fact>
+    Public Sub RenamedAndNewGroupsKeepTheirOwnSections()
+        WriteINIString("REPARTO1", "Z-PORTAL_URL", "https://h/x?a=1", Ini)
+        WriteINIString("GROUP_2", "GROUP_NR", "0005", Ini)
+        Dim url As String = ""
+        Config(Sub(f)
+                   ClickNode(f.tvwOrg, "REPARTO1")
+                   f.RinominaToolStripMenuItem.PerformClick()
+                   Sample.All(f.tvwOrg).OfType(Of TextBox).First().Text = "SEDE"
+                   f.tvwOrg.SelectedNode.EndEdit(False)
+                   ClickNode(f.tvwOrg, "GROUP_2")
+                   ClickNode(f.tvwOrg, "SEDE")
+                   url = f.txtZPURL.Text
+                   f.NuovoGruppoToolStripMenuItem.PerformClick()
+               End Sub)
+        Assert.Equal("https://h/x?a=1", url)
+        Assert.Equal("https://h/x?a=1", GetINIString("Z-PORTAL_URL", "", "SEDE", Ini))
+        Assert.Equal("SEDE", MAIN.Array_TERM.First(Function(t) t.Nome_Term = "Ingresso").Group)
+        Assert.Equal("0005", GetINIString("GROUP_NR", "", "GROUP_2", Ini))
+        Assert.Equal("0006", GetINIString("GROUP_NR", "", "GROUP_3", Ini))
+    End Sub
+End Class
