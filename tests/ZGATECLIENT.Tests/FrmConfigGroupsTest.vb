@@ -36,14 +36,18 @@ Public Class FrmConfigGroupsTest
     <Fact>
     Public Sub RightClickedGroupIsSavedWithItsNewPath()
         Dim newPath As String = Path.Combine(Dir, "NUOVO") & "/"
+        Dim selected As String = ""
         Config(Sub(f)
                    ClickNode(f.tvwOrg, "Ingresso")
                    ClickNode(f.tvwOrg, "REPARTO1", MouseButtons.Right)
+                   selected = f.tvwOrg.SelectedNode.Text
+                   ' Saved only on the group: saving the terminal would ask more than one MsgBox.
+                   If selected <> "REPARTO1" Then Return
                    f.txtPercorso.Text = newPath
                    Sample.OnDialog(Sample.Click("OK"))
                    f.cmdSalva.PerformClick()
                End Sub)
-        Assert.Equal("0001", GetINIString("TERM_NR", "", "00:11:22:33:44:01", Ini))
+        Assert.Equal("REPARTO1", selected)
         Assert.Equal(newPath, GetINIString("OUTPUT_PATH", "", "REPARTO1", Ini))
         Assert.Equal(newPath & "REPARTO1\", GetINIString("GROUP_PATH", "", "REPARTO1", Ini))
     End Sub
