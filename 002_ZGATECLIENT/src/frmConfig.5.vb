@@ -627,8 +627,8 @@ Partial Public Class FrmConfig
                If IsNumeric(txtzpTimeout.Text) Then WriteINIString(Chiave, "Z-PORTAL_TIME", txtzpTimeout.Text, ZGATE_File_INI)
             End If
          End If
-         ' A new path has already set GROUP_PATH above; otherwise a non-empty path box sets it.
-         If PathApp1 = PathApp And txtZPPercorso.Text.Trim <> "" Then WriteINIString(Chiave, "GROUP_PATH", txtZPPercorso.Text, ZGATE_File_INI)
+         ' A new path has already set GROUP_PATH above.
+         If PathApp1 = PathApp Then WriteINIString(Chiave, "GROUP_PATH", txtZPPercorso.Text, ZGATE_File_INI)
          If txtZPUtente.Text.Trim <> "" Then WriteINIString(Chiave, "Z-PORTAL_USER", txtZPUtente.Text, ZGATE_File_INI)
          ' An empty password deletes the encoded key. The plain Z-PORTAL_PWD key is always
          ' removed.
