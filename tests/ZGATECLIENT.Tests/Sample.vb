@@ -30,6 +30,9 @@ Public Module Sample
         MAIN.Array_Gruppi = Nothing
         HandlerError = Nothing
         Pending.Clear()
+        ' Mono's file dialog reopens the folder it last used and, when that folder is gone, opens an
+        ' extra warning window first: start each test from the current folder, as a new user does.
+        File.Delete(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), ".mono", "mwf_config"))
         Return dir
     End Function
 
