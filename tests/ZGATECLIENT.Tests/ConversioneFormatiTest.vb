@@ -3,34 +3,16 @@
 Public Class ConversioneFormatiTest
     Private ReadOnly Dir As String = Sample.Prepare()
 
-    Private Shared Function Ctl(f As Control, name As String) As Control
-        Return Sample.All(f).First(Function(c) c.Name = name)
-    End Function
-
-    ''' <summary>
-    ''' Converts the lines from one format to another in the open frmConversione; returns the output.
-    ''' </summary>
-    Private Function Converti(f As Form, da As String, a As String, ParamArray lines() As String) As String()
-        Dim input As String = Path.Combine(Dir, da & ".in"), output As String = Path.Combine(Dir, a & ".out")
-        File.WriteAllLines(input, lines)
-        CType(Ctl(f, "cb_format_input"), ComboBox).SelectedItem = da
-        CType(Ctl(f, "cb_format_export"), ComboBox).SelectedItem = a
-        Ctl(f, "tb_sfd").Text = output
-        Ctl(f, "tb_ofd").Text = input
-        CType(Ctl(f, "btn_export"), Button).PerformClick()
-        Return File.ReadAllLines(output)
-    End Function
-
     <Fact>
     Public Sub ConvertsBetweenSampleFormatsAndNativeX1()
         Dim accessi() As String = Nothing, nativo() As String = Nothing, rilev() As String = Nothing
         Using m As MAIN = Sample.OpenMain()
             Sample.OnDialog(Sub(f)
-                                accessi = Converti(f, "RILEV", "ACCESSI", "150324 0830 00001234 E", "160324 1745 00000077 U")
-                                nativo = Converti(f, "ACCESSI", "Native X1", accessi)
+                                accessi = Sample.Converti(f, Dir, "RILEV", "ACCESSI", "150324 0830 00001234 E", "160324 1745 00000077 U")
+                                nativo = Sample.Converti(f, Dir, "ACCESSI", "Native X1", accessi)
                                 ' A native record of code 03 (check-in before the first alarm) is dropped.
-                                rilev = Converti(f, "Native X1", "RILEV", nativo.Concat({"20240316,180000,1,,00000077,03,0,1,"}).ToArray())
-                                CType(Ctl(f, "btn_exit"), Button).PerformClick()
+                                rilev = Sample.Converti(f, Dir, "Native X1", "RILEV", nativo.Concat({"20240316,180000,1,,00000077,03,0,1,"}).ToArray())
+                                CType(Sample.Ctl(f, "btn_exit"), Button).PerformClick()
                             End Sub)
             m.ConversioneFileToolStripMenuItem.PerformClick()
         End Using
@@ -48,7 +30,7 @@ Public Class ConversioneFormatiTest
         Using m As MAIN = Sample.OpenMain()
             Sample.Unlock(m)
             Sample.OnDialog(Sub(f)
-                                CType(Ctl(f, "lstTracciati"), ListView).Items(row).Selected = True
+                                CType(Sample.Ctl(f, "lstTracciati"), ListView).Items(row).Selected = True
                                 Sample.Click(aLingue(99))(f)
                                 Sample.Click(aLingue(3))(f)
                             End Sub)

@@ -68,7 +68,7 @@ Public Module Sample
     Public Sub Unlock(m As MAIN)
         File.AppendAllText(Path.Combine(ExeDir, "ZCLIENT.ini"), "PASSWORD=pw" & vbCrLf)
         OnDialog(Sub(f)
-                     All(f).First(Function(c) c.Name = "txtPWD").Text = "pw"
+                     Ctl(f, "txtPWD").Text = "pw"
                      Click("OK")(f)
                  End Sub)
         m.PasswordToolStripMenuItem.PerformClick()
@@ -115,6 +115,28 @@ Public Module Sample
     ''' </summary>
     Public Function Message(f As Form) As String
         Return CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f))
+    End Function
+
+    ''' <summary>
+    ''' The control of this name anywhere in the window.
+    ''' </summary>
+    Public Function Ctl(f As Control, name As String) As Control
+        Return All(f).First(Function(c) c.Name = name)
+    End Function
+
+    ''' <summary>
+    ''' Converts the lines from one format to another in an open frmConversione, through files in
+    ''' dir; returns the output.
+    ''' </summary>
+    Public Function Converti(f As Form, dir As String, da As String, a As String, ParamArray lines() As String) As String()
+        Dim input As String = Path.Combine(dir, da & ".in"), output As String = Path.Combine(dir, a & ".out")
+        File.WriteAllLines(input, lines)
+        CType(Ctl(f, "cb_format_input"), ComboBox).SelectedItem = da
+        CType(Ctl(f, "cb_format_export"), ComboBox).SelectedItem = a
+        Ctl(f, "tb_sfd").Text = output
+        Ctl(f, "tb_ofd").Text = input
+        CType(Ctl(f, "btn_export"), Button).PerformClick()
+        Return File.ReadAllLines(output)
     End Function
 
     Public Function All(c As Control) As IEnumerable(Of Control)

@@ -7,10 +7,6 @@ Public Class frmCreaTrcTest
         CaricaArrayLingue("ITALIANO")              ' Prepare put Lang.ini beside the test host
     End Sub
 
-    Private Shared Function Ctl(f As Control, name As String) As Control
-        Return Sample.All(f).First(Function(c) c.Name = name)
-    End Function
-
     ''' <summary>
     ''' Handler for frmCreaTrc: fills name, description, mask, entry and exit codes, then Salva.
     ''' </summary>
@@ -18,7 +14,7 @@ Public Class frmCreaTrcTest
         Return Sub(f)
                    Dim names() As String = {"txtNome", "txtDesc", "txtMaschera", "txtEntrata", "txtUscita"}
                    For i As Integer = 0 To v.Length - 1
-                       Ctl(f, names(i)).Text = v(i)
+                       Sample.Ctl(f, names(i)).Text = v(i)
                    Next
                    Sample.Click("Salva")(f)
                End Sub
@@ -30,7 +26,7 @@ Public Class frmCreaTrcTest
     ''' </summary>
     Private Function Formati(row As Integer, button As String, crea As Action(Of Form)) As String()
         Sample.OnDialog(Sub(f)
-                            If row >= 0 Then CType(Ctl(f, "lstTracciati"), ListView).Items(row).Selected = True
+                            If row >= 0 Then CType(Sample.Ctl(f, "lstTracciati"), ListView).Items(row).Selected = True
                             Sample.Click(button)(f)
                             Sample.Click("Salva")(f)
                         End Sub)
@@ -49,17 +45,10 @@ Public Class frmCreaTrcTest
         Assert.Equal(3, lines.Length)
         Assert.Equal("PROVA      Prova CSV                      " & fmt.PadRight(65) & "E   U  ", lines(2))
 
-        Dim input As String = Path.Combine(Dir, "in.txt"), output As String = Path.Combine(Dir, "out.txt")
-        File.WriteAllLines(input, {"0001;00001234;15/03/2024;08:30;E", "0002;00000077;16/03/2024;17:45;U"})
         Using conv As New frmConversione
             conv.Show()
-            CType(Ctl(conv, "cb_format_input"), ComboBox).SelectedItem = "PROVA"
-            CType(Ctl(conv, "cb_format_export"), ComboBox).SelectedItem = "ACCESSI"
-            Ctl(conv, "tb_sfd").Text = output
-            Ctl(conv, "tb_ofd").Text = input
-            CType(Ctl(conv, "btn_export"), Button).PerformClick()
+            Assert.Equal({"0001000012341503202408301", "0002000000771603202417452"}, Sample.Converti(conv, Dir, "PROVA", "ACCESSI", "0001;00001234;15/03/2024;08:30;E", "0002;00000077;16/03/2024;17:45;U"))
         End Using
-        Assert.Equal({"0001000012341503202408301", "0002000000771603202417452"}, File.ReadAllLines(output))
     End Sub
 
     <Fact>
@@ -67,7 +56,7 @@ Public Class frmCreaTrcTest
         Dim before() As String = File.ReadAllLines(Path.Combine(Dir, "format.dat"))
         Dim seen As String = ""
         Dim lines() As String = Formati(1, "Modifica", Sub(f)
-                                                           seen = String.Join("|", Ctl(f, "txtNome").Text, Ctl(f, "txtMaschera").Text, Ctl(f, "txtEntrata").Text, Ctl(f, "txtUscita").Text)
+                                                           seen = String.Join("|", Sample.Ctl(f, "txtNome").Text, Sample.Ctl(f, "txtMaschera").Text, Sample.Ctl(f, "txtEntrata").Text, Sample.Ctl(f, "txtUscita").Text)
                                                            Fill("RILEV2", "Rilevazioni nuove", "%8N%2H%2M", "I", "O")(f)
                                                        End Sub)
         Assert.Equal("RILEV|%2g%2m%2a %2H%2M %8N %1v|E|U", seen)
