@@ -384,6 +384,7 @@ ErrorHandler:
                             ' Reselects a node from the constructor index: 0 gives "grp0", and 3
                             ' gives "ter2".
                             OutList(tvwOrg, IIf(External_Index = 0, "grp0", "ter" & (External_Index - 1).ToString), Array_Gruppi)
+                            LoadData(Mid(tvwOrg.SelectedNode.Name, 4), IIf(Microsoft.VisualBasic.Left(tvwOrg.SelectedNode.Name, 3) = "grp", True, False))
                         End If
                     End If
                 Catch ex As Exception

@@ -751,7 +751,6 @@ Partial Public Class FrmConfig
                             lblgrpGong.Text = lblgrpGong.Text & " ( " & RicercaParametriINI(mac, "GNG_DOWNLOAD_BUFFER", Grp, ZGATE_File_INI) & " )"
                         End If
                     End If
-                    lblgrpGong.Text = lblgrpGong.Text & " Keep Alive: "
                     If RicercaParametriINI(mac, "GNG_KEEP_ALIVE", Grp, ZGATE_File_INI) = "N" Then
                         lblgrpGong.Text = lblgrpGong.Text & " Keep Alive: DISABILITATO"
                     Else

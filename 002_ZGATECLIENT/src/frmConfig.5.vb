@@ -412,9 +412,9 @@ Partial Public Class FrmConfig
       If txtEMoggettoKo.Text <> "" Then WriteINIString(Chiave, "EMAIL_KO_SUBJECT", txtEMoggettoKo.Text, ZGATE_File_INI)
       ' Line breaks become "|" so that multi-line text fits on one INI line, e.g. "Line1",
       ' newline, "Line2" is stored as "Line1|Line2".
-      If txtEMtestoKo.Text <> "" Then WriteINIString(Chiave, "EMAIL_KO_TEXT", Replace(txtEMtestoKo.Text, vbCrLf, "|"), ZGATE_File_INI)
+      If txtEMtestoKo.Text <> "" Then WriteINIString(Chiave, "EMAIL_KO_TEXT", Replace(Replace(txtEMtestoKo.Text, vbCrLf, "|"), vbLf, "|"), ZGATE_File_INI)
       If txtEMoggettoOK.Text <> "" Then WriteINIString(Chiave, "EMAIL_OK_SUBJECT", txtEMoggettoOK.Text, ZGATE_File_INI)
-      If txtEMtestoOK.Text <> "" Then WriteINIString(Chiave, "EMAIL_OK_TEXT", Replace(txtEMtestoOK.Text, vbCrLf, "|"), ZGATE_File_INI)
+      If txtEMtestoOK.Text <> "" Then WriteINIString(Chiave, "EMAIL_OK_TEXT", Replace(Replace(txtEMtestoOK.Text, vbCrLf, "|"), vbLf, "|"), ZGATE_File_INI)
 
       If txtEMsmtpPORT.Text = "" Then DeleteKey(Chiave, "EMAIL_PORT", ZGATE_File_INI)
       If txtEMsmtpSRV.Text = "" Then DeleteKey(Chiave, "EMAIL_SMTP", ZGATE_File_INI)

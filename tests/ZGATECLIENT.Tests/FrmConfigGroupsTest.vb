@@ -73,4 +73,51 @@ Public Class FrmConfigGroupsTest
         Assert.Equal("0005", GetINIString("GROUP_NR", "", "GROUP_2", Ini))
         Assert.Equal("0006", GetINIString("GROUP_NR", "", "GROUP_3", Ini))
     End Sub
+
+    ''' <summary>
+    ''' The lines of the [name] section of the INI.
+    ''' </summary>
+    Private Function Section(name As String) As String()
+        Return File.ReadAllLines(Ini).SkipWhile(Function(l) l <> "[" & name & "]").Skip(1).TakeWhile(Function(l) Not l.StartsWith("[")).Where(Function(l) l <> "").ToArray()
+    End Function
+
+    <Fact>
+    Public Sub SaveAfterDeletingAGroupLeavesGlobalAsItWas()
+        Dim before As String() = {}
+        Dim shown As String = ""
+        Config(Sub(f)
+                   ' A first Salva fills in the keys that GLOBAL's panels always write.
+                   Sample.OnDialog(Sample.Click("OK"))
+                   f.cmdSalva.PerformClick()
+                   before = Section("GLOBAL")
+                   f.NuovoGruppoToolStripMenuItem.PerformClick()
+                   ClickNode(f.tvwOrg, "GROUP_1")
+                   For Each r As String In {"Yes", "Yes"}
+                       Sample.OnDialog(Sample.Click(r))
+                   Next
+                   f.EliminaGruppoToolStripMenuItem.PerformClick()
+                   shown = f.tvwOrg.SelectedNode.Text
+                   Sample.OnDialog(Sample.Click("OK"))
+                   f.cmdSalva.PerformClick()
+               End Sub)
+        Assert.Equal("GLOBAL", shown)
+        Assert.Equal("", GetINIString("GROUP_PATH", "", "GROUP_1", Ini))
+        Assert.Equal(before, Section("GLOBAL"))
+    End Sub
+
+    <Fact>
+    Public Sub TwoLineMailTextIsSavedOnOneLineAndShownOnTwo()
+        Dim lines As String() = {}
+        Config(Sub(f)
+                   ClickNode(f.tvwOrg, "REPARTO1")
+                   f.txtEMtestoKo.Lines = {"Riga uno", "Riga due"}
+                   Sample.OnDialog(Sample.Click("OK"))
+                   f.cmdSalva.PerformClick()
+                   ClickNode(f.tvwOrg, "GLOBAL")
+                   ClickNode(f.tvwOrg, "REPARTO1")
+                   lines = f.txtEMtestoKo.Lines
+               End Sub)
+        Assert.Equal("Riga uno|Riga due", GetINIString("EMAIL_KO_TEXT", "", "REPARTO1", Ini))
+        Assert.Equal({"Riga uno", "Riga due"}, lines)
+    End Sub
 End Class

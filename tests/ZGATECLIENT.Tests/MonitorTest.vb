@@ -72,4 +72,25 @@ Public Class MonitorTest
             Assert.Equal(Drawing.Color.Black, m.lblKO.ForeColor)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ConfigurazioneWebHandsTheAddressToTheBrowser()
+        WriteINIString("00:11:22:33:44:01", "IP_ADD", "10.1.2.3", Ini)
+        ' xdg-open hands the address to the program named in BROWSER: here a script that writes it.
+        Dim opened As String = Path.Combine(Dir, "browser.txt"), script As String = Path.Combine(Dir, "browser.sh")
+        File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ""$1"" > """ & opened & """" & vbLf)
+        Shell("chmod +x """ & script & """", AppWinStyle.Hide, True)
+        Environment.SetEnvironmentVariable("BROWSER", script)
+        Using m As MAIN = Sample.OpenMain()
+            Sample.Unlock(m)
+            Seleziona(m, "Ingresso")
+            m.ConfigurazioneWebToolStripMenuItem.PerformClick()
+            For i As Integer = 1 To 100
+                If File.Exists(opened) Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.False(m.IsDisposed)
+        End Using
+        Assert.Equal("http://10.1.2.3/", File.ReadAllText(opened).Trim())
+    End Sub
 End Class

@@ -47,8 +47,8 @@ Public Module Sample
     ''' Runs ZGATECLIENT.exe in batch mode as its callers do and returns what it wrote to intmen.ret.
     ''' </summary>
     Public Function Batch(ParamArray args As String()) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(BinDir, "ZGATECLIENT.exe") & """ " & String.Join(" ", args)) With {.UseShellExecute = False})
-        Assert.True(p.WaitForExit(60000))
+        ' Shell, not Process: the program's own stand-in System.Diagnostics.Process is visible here too.
+        Assert.Equal(0, Shell("mono """ & Path.Combine(BinDir, "ZGATECLIENT.exe") & """ " & String.Join(" ", args), AppWinStyle.Hide, True, 60000))
         Return File.ReadAllText(Path.Combine(BinDir, "intmen.ret"))
     End Function
 
