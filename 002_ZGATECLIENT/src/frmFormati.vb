@@ -100,6 +100,7 @@ Public Class frmFormati
         If Me.lstTracciati.SelectedItems.Count > 0 Then
             Dim oFRC As New frmCreaTrc(Elenco_Formati, CInt(Me.lstTracciati.SelectedItems(0).Tag))
             oFRC.ShowDialog(Me)
+            oFRC.Dispose()
             Call Aggiorna_Lista()
         End If
     End Sub
@@ -108,6 +109,7 @@ Public Class frmFormati
         If Me.lstTracciati.SelectedItems.Count > 0 Then
             Dim oFRC As New frmCreaTrc(Elenco_Formati, CInt(Me.lstTracciati.SelectedItems(0).Tag))
             oFRC.ShowDialog(Me)
+            oFRC.Dispose()
             Call Aggiorna_Lista()
         End If
     End Sub
@@ -142,6 +144,7 @@ Public Class frmFormati
     Private Sub cmdNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNew.Click
         Dim oFRC As New frmCreaTrc(Elenco_Formati, (-1))
         oFRC.ShowDialog(Me)
+        oFRC.Dispose()
         Call Aggiorna_Lista()
     End Sub
 
