@@ -436,8 +436,7 @@ ErrorHandler:
             End If
             .Filter = "*.*|*.*"
             .Title = "Percorso file timbrature"
-            .ShowDialog()
-            If Len(.FileName) > 0 Then
+            If .ShowDialog() = DialogResult.OK AndAlso Len(.FileName) > 0 Then
                 If .FileName <> "*.*" Then
                     txt.Text = .FileName
                 End If

@@ -169,7 +169,7 @@ Partial Public Class FrmConfig
 			' only user databases are listed.
 			strSql = "SELECT [name] FROM master.dbo.sysdatabases  WHERE dbid > 4 "
 			objSQL = New SqlCommand(strSql, objSQLConn)
-			objSQLDR = objSQL.ExecuteReader()
+			objSQLDR = objSQL.ExecuteReader(CommandBehavior.CloseConnection)
 			Do While objSQLDR.Read()
 				cmbListdb.Items.Add(objSQLDR(0))
 			Loop

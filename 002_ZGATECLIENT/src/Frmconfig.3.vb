@@ -335,7 +335,7 @@ Partial Public Class FrmConfig
             lblTipo.Visible = False
             rbGong.Visible = False
             rbElink.Visible = False
-            grpWcmdGong.Visible = True
+            grpWcmdGong.Visible = File.Exists(IO.Path.GetDirectoryName(ZGATE_File_INI) & "\cmdgong.prm")
             txtIP.Text = ""
             lblIP.Text = ""
             txtIP.Enabled = False

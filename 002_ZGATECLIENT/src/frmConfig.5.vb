@@ -416,7 +416,7 @@ Partial Public Class FrmConfig
       If txtEMoggettoOK.Text <> "" Then WriteINIString(Chiave, "EMAIL_OK_SUBJECT", txtEMoggettoOK.Text, ZGATE_File_INI)
       If txtEMtestoOK.Text <> "" Then WriteINIString(Chiave, "EMAIL_OK_TEXT", Replace(Replace(txtEMtestoOK.Text, vbCrLf, "|"), vbLf, "|"), ZGATE_File_INI)
 
-      If txtEMsmtpPORT.Text = "" Then DeleteKey(Chiave, "EMAIL_PORT", ZGATE_File_INI)
+      If txtEMsmtpPORT.Text = "" And Not chkAbilEmail.Checked Then DeleteKey(Chiave, "EMAIL_PORT", ZGATE_File_INI)
       If txtEMsmtpSRV.Text = "" Then DeleteKey(Chiave, "EMAIL_SMTP", ZGATE_File_INI)
       If txtEMsmtpUSER.Text = "" Then DeleteKey(Chiave, "EMAIL_USER", ZGATE_File_INI)
       If txtEMdest.Text = "" Then DeleteKey(Chiave, "EMAIL_TO", ZGATE_File_INI)
@@ -532,7 +532,7 @@ Partial Public Class FrmConfig
                   ' A MAC address found in the file but not in Array_TERM is appended as a new
                   ' entry.
                   If Not blnApp Then
-                     Indice = Indice + 1
+                     Indice = Array_TERM.Count
                      ReDim Preserve Array_TERM(Indice)
                      Array_TERM(Indice).Mac_Address = Replace(Appoggio, "[", "").Replace("]", "")
                      Array_TERM(Indice).Group = RicercaParametriINI_Singolo(Array_TERM(Indice).Mac_Address, "GROUP", ZGATE_File_INI)

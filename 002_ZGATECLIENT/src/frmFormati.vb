@@ -155,7 +155,7 @@ Public Class frmFormati
     Private Sub cmdSalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSalva.Click
         ' Always writes format.dat, so a list built from tformat.dat is read back from format.dat
         ' on the next load.
-        IO.File.WriteAllLines(Path.GetDirectoryName(MAIN.ZGATE_File_INI) & "\format.dat", Elenco_Formati)
+        IO.File.WriteAllLines(Path.GetDirectoryName(MAIN.ZGATE_File_INI) & "\format.dat", If(Elenco_Formati, New String() {}))
         Me.Close()
     End Sub
 End Class

@@ -70,7 +70,7 @@ Public Class frmServizio
                 WriteINIString("GLOBAL", "TCP_ENABLED", IIf(chkTCP_ENABLED.Checked = True, "Y", "N"), ZGATE_File_INI)
                 WriteINIString("GLOBAL", "SSL_DISABLED", IIf(chkSSL.Checked = True, "Y", "N"), ZGATE_File_INI)
             Else
-                txtPorta.Text = GetINIString("HTTP_PORT", "", "GLOBAL", ZGATE_File_INI)
+                txtPorta.Text = GetINIString("HTTP_PORT", "80", "GLOBAL", ZGATE_File_INI)
                 txtIP.Text = GetINIString("HTTP_IP", "*", "GLOBAL", ZGATE_File_INI)
                 If GetINIString("TCP_ENABLED", "", "GLOBAL", ZGATE_File_INI) = "Y" Then
                     chkTCP_ENABLED.Checked = True

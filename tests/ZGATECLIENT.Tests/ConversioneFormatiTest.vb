@@ -1,5 +1,6 @@
 ' Jobs 6-7: Utilità > Conversione File (frmConversione, MAIN's default instance) with the sample's
-' formats and "Native X1", and File > Elenco Formati (frmFormati) deleting a format.
+' formats and "Native X1", and File > Elenco Formati (frmFormati) deleting a format or saving an
+' empty list.
 Public Class ConversioneFormatiTest
     Private ReadOnly Dir As String = Sample.Prepare()
 
@@ -53,5 +54,18 @@ Public Class ConversioneFormatiTest
         Dim before() As String = File.ReadAllLines(Path.Combine(Dir, "format.dat"))
         Assert.Equal(before, Elimina(0, "Yes", "No"))
         Assert.Equal({before(1)}, Elimina(0, "Yes", "Yes"))
+    End Sub
+
+    <Fact>
+    Public Sub TemplateWithoutFormatsSavesAnEmptyList()
+        File.Delete(Path.Combine(Dir, "format.dat"))
+        File.WriteAllText(Path.Combine(Dir, "tformat.dat"), "; nessun formato" & vbCrLf)
+        Using m As MAIN = Sample.OpenMain()
+            Sample.Unlock(m)
+            Sample.OnDialog(Sample.Click(aLingue(3)))
+            m.FormatiMenuItem.PerformClick()
+        End Using
+        Assert.Null(Sample.HandlerError)
+        Assert.Empty(File.ReadAllLines(Path.Combine(Dir, "format.dat")))
     End Sub
 End Class

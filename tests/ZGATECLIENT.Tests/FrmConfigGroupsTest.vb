@@ -44,9 +44,12 @@ Public Class FrmConfigGroupsTest
                    ' Saved only on the group: saving the terminal would ask more than one MsgBox.
                    If selected <> "REPARTO1" Then Return
                    f.txtPercorso.Text = newPath
+                   ' A terminal the gateway added to the INI while the program ran is read back too.
+                   File.AppendAllText(Ini, "[00:11:22:33:44:03]" & vbCrLf & "NAME=Nuovo" & vbCrLf)
                    Sample.OnDialog(Sample.Click("OK"))
                    f.cmdSalva.PerformClick()
                End Sub)
+        Assert.Equal({"Ingresso", "Magazzino", "Nuovo"}, MAIN.Array_TERM.Select(Function(t) t.Nome_Term))
         Assert.Equal("REPARTO1", selected)
         Assert.Equal(newPath, GetINIString("OUTPUT_PATH", "", "REPARTO1", Ini))
         Assert.Equal(newPath & "REPARTO1\", GetINIString("GROUP_PATH", "", "REPARTO1", Ini))
@@ -60,7 +63,7 @@ Public Class FrmConfigGroupsTest
         Config(Sub(f)
                    ClickNode(f.tvwOrg, "REPARTO1")
                    f.RinominaToolStripMenuItem.PerformClick()
-                   Sample.All(f.tvwOrg).OfType(Of TextBox).First().Text = "SEDE"
+                   Sample.All(f.tvwOrg).OfType(Of TextBox).First().Text = "sede"
                    f.tvwOrg.SelectedNode.EndEdit(False)
                    ClickNode(f.tvwOrg, "GROUP_2")
                    ClickNode(f.tvwOrg, "SEDE")
@@ -72,6 +75,18 @@ Public Class FrmConfigGroupsTest
         Assert.Equal("SEDE", MAIN.Array_TERM.First(Function(t) t.Nome_Term = "Ingresso").Group)
         Assert.Equal("0005", GetINIString("GROUP_NR", "", "GROUP_2", Ini))
         Assert.Equal("0006", GetINIString("GROUP_NR", "", "GROUP_3", Ini))
+    End Sub
+
+    <Fact>
+    Public Sub CancelledFileChooserKeepsThePath()
+        Dim kept As String = ""
+        Config(Sub(f)
+                   f.txtFileT1.Text = Path.Combine(Dir, "tmb.dat")
+                   Sample.OnDialog(Sample.Click("Cancel"))
+                   f.cmdCercaT1.PerformClick()
+                   kept = f.txtFileT1.Text
+               End Sub)
+        Assert.Equal(Path.Combine(Dir, "tmb.dat"), kept)
     End Sub
 
     ''' <summary>
