@@ -162,7 +162,7 @@ Public Class frmConversione
               Converted_TMB = ConvertiFile(RAW_TMB, _
                                            Name_term, _
                                            Terminal_id)
-              Scrivi_File(tb_sfd.Text, Converted_TMB, False)
+              If Not Scrivi_File(tb_sfd.Text, Converted_TMB, False) Then Exit For
               Pb.Value += 1
               ' Lets the bar repaint while the loop runs on the UI thread.
               Application.DoEvents()
@@ -173,7 +173,7 @@ Public Class frmConversione
               Converted_TMB = ConvertiFile(RAW_TMB, _
                                            Terminal_nr, _
                                            Terminal_id)
-              Scrivi_File(tb_sfd.Text, Converted_TMB, False)
+              If Not Scrivi_File(tb_sfd.Text, Converted_TMB, False) Then Exit For
               Pb.Value += 1
               Application.DoEvents()
             Next
@@ -183,7 +183,7 @@ Public Class frmConversione
           'EXPORT RAW TMB
           For index_term = 0 To ValueToRead.Count - 1
             RAW_TMB = Get_RAW_TMB_LINE(ValueToRead(index_term))
-            Scrivi_File(tb_sfd.Text, RAW_TMB, False)
+            If Not Scrivi_File(tb_sfd.Text, RAW_TMB, False) Then Exit For
             Pb.Value += 1
             Application.DoEvents()
           Next
@@ -194,13 +194,13 @@ Public Class frmConversione
         'NATIVO X1 in CUSTOM
 
         For index_term = 0 To ValueToRead.Count - 1
-          ' Native lines are passed as they are, and the forced terminal is not applied on this
-          ' path.
+          ' Native lines are passed as they are. They hold no terminal, so only a forced terminal
+          ' is written; otherwise the terminal number and id are zeros.
           RAW_TMB = ValueToRead(index_term)
           Converted_TMB = ConvertiFile(RAW_TMB, _
-                                       Terminal_nr, _
-                                       Terminal_id)
-          Scrivi_File(tb_sfd.Text, Converted_TMB, False)
+                                       Name_term, _
+                                       "")
+          If Not Scrivi_File(tb_sfd.Text, Converted_TMB, False) Then Exit For
           Pb.Value += 1
           Application.DoEvents()
         Next
@@ -251,10 +251,10 @@ Public Class frmConversione
     Inizio_Proc_maschera = False
     If File.Exists(System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\" & "format.dat") Then
       For Contatore = 0 To xFile.Count - 1
-        ' A line matches only if the text before its first space equals the combo text, which is
-        ' its first 10 characters trimmed. A name longer than 10 characters or with an embedded
-        ' space never matches.
-        If Microsoft.VisualBasic.Strings.Left(xFile(Contatore), xFile(Contatore).IndexOf(" ")) = format_name Then
+        ' A line matches only if the text before its first space (the whole line if it has none)
+        ' equals the combo text, which is its first 10 characters trimmed. A name longer than 10
+        ' characters or with an embedded space never matches.
+        If Microsoft.VisualBasic.Strings.Left(xFile(Contatore), (xFile(Contatore) & " ").IndexOf(" ")) = format_name Then
           Inizio_Proc_maschera = True
           Maschera = Microsoft.VisualBasic.Strings.Mid(xFile(Contatore), 43, 65)
           InputFormat.verso_e = Trim(Mid(xFile(Contatore), 108, 3))
@@ -430,7 +430,8 @@ Public Class frmConversione
 
                       TroovaInfo = False
                   End Select
-
+                  ' Any other letter closes the token too, and takes no column.
+                  TroovaInfo = False
                   Lung = ""
                 End If
               Else
@@ -645,7 +646,7 @@ Public Class frmConversione
       'Il formato di conversione e' contenuto nel file format.dat
       'Estraggo formato data dal file format.dat'
       For Contatore = 0 To xFile.Count - 1
-        If Microsoft.VisualBasic.Strings.Left(xFile(Contatore), xFile(Contatore).IndexOf(" ")) = selected_format Then
+        If Microsoft.VisualBasic.Strings.Left(xFile(Contatore), (xFile(Contatore) & " ").IndexOf(" ")) = selected_format Then
           ' Only the first format.dat line with this name is used. Its mask is in columns 43-107,
           ' the entry code in 108-110 and the exit code in 112-114.
           ConvertedTMB = Trim(Microsoft.VisualBasic.Strings.Mid(xFile(Contatore), 43, 65))
@@ -1009,7 +1010,7 @@ Public Class frmConversione
 
         ' 1 o piu formati definiti
         '
-        If GetINIString("FORMAT", "", selected_format, System.IO.Path.GetDirectoryName(System.AppDomain.CurrentDomain.BaseDirectory) & "\tformat.dat") <> "" Then
+        If GetINIString("FORMAT", "", selected_format, System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\tformat.dat") <> "" Then
           'Selezionato formato esegui : 
           Contatore = 0
           val_out = ""
@@ -1020,9 +1021,9 @@ Public Class frmConversione
 
           ' In tformat.dat the layout is a template. Each placeholder letter is overwritten from
           ' its first to its last occurrence.
-          FORMAT = GetINIString("FORMAT", "", selected_format, System.IO.Path.GetDirectoryName(System.AppDomain.CurrentDomain.BaseDirectory) & "\tformat.dat")
-          IN_LETTO = GetINIString("IN", "1", selected_format, System.IO.Path.GetDirectoryName(System.AppDomain.CurrentDomain.BaseDirectory) & "\tformat.dat")
-          OUT_LETTO = GetINIString("OUT", "0", selected_format, System.IO.Path.GetDirectoryName(System.AppDomain.CurrentDomain.BaseDirectory) & "\tformat.dat")
+          FORMAT = GetINIString("FORMAT", "", selected_format, System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\tformat.dat")
+          IN_LETTO = GetINIString("IN", "1", selected_format, System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\tformat.dat")
+          OUT_LETTO = GetINIString("OUT", "0", selected_format, System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\tformat.dat")
 
           MyArray = TMB.Split(","c)
           ' A line with no comma is written unchanged in this branch, including "err".
@@ -1105,18 +1106,22 @@ Public Class frmConversione
   End Function
 
   ''' <summary>
-  ''' Appends one line in ASCII encoding, so any non-ASCII character is written as "?".
+  ''' Appends one line in ASCII encoding, so any non-ASCII character is written as "?". Returns
+  ''' False, after showing the file name, when the line cannot be written, so the run stops.
   ''' </summary>
-  Private Sub Scrivi_File(ByVal sFileToWrite As String, _
-                          ByVal TMB_CONV As String, _
-                          ByVal hide As Boolean)
+  Private Function Scrivi_File(ByVal sFileToWrite As String, _
+                               ByVal TMB_CONV As String, _
+                               ByVal hide As Boolean) As Boolean
     Dim iTrys As Integer = 1
     Dim boolDone As Boolean = False
 
 
     ' Dropped records arrive here as empty strings and are skipped.
-    If TMB_CONV.Trim = "" Then Exit Sub
-    If sFileToWrite.Trim = "" Then Exit Sub
+    If TMB_CONV.Trim = "" Then Return True
+    If sFileToWrite.Trim = "" Then
+      MessageBox.Show(sFileToWrite, aLingue(119))
+      Return False
+    End If
 
     Do Until boolDone
       Try
@@ -1131,11 +1136,12 @@ Public Class frmConversione
       Catch
         'check if exceeding max tries
         iTrys = iTrys + 1
-        ' After three failed attempts the line is abandoned without any message.
+        ' After three failed attempts the file name is shown and the line is not written.
         If iTrys <= 3 Then
           boolDone = False
         Else
-          boolDone = True
+          MessageBox.Show(sFileToWrite, aLingue(119))
+          Return False
         End If
         Err.Clear()
       End Try
@@ -1143,8 +1149,8 @@ Public Class frmConversione
 
     ' SetAttributes replaces all attributes, leaving only Hidden.
     If hide Then IO.File.SetAttributes(sFileToWrite, IO.FileAttributes.Hidden)
-
-  End Sub
+    Return True
+  End Function
 
   Private Sub cb_forzaTerm_CheckedChanged(ByVal sender As Object, _
                                           ByVal e As System.EventArgs) _
@@ -1165,6 +1171,7 @@ Public Class frmConversione
     'FILL TERMINALS COMBOBOX'
 
     cb_Terminale.Items.Clear()
+    If MAIN.Array_TERM Is Nothing Then Return LOAD_RES
     For index As Integer = 0 To MAIN.Array_TERM.Count - 1
       Me.cb_Terminale.Items.Add(MAIN.Array_TERM(index).Nome_Term)
     Next
@@ -1181,6 +1188,7 @@ Public Class frmConversione
 
     ' "0000" is returned when no terminal name matches. If names repeat, the last match wins.
     id_Term = "0000"
+    If MAIN.Array_TERM Is Nothing Then Return id_Term
     For idx_Name_Term = 0 To MAIN.Array_TERM.Count - 1
       If Me.cb_Terminale.Text = MAIN.Array_TERM(idx_Name_Term).Nome_Term Then
         id_Term = Trim(MAIN.Array_TERM(idx_Name_Term).Nr_Term)

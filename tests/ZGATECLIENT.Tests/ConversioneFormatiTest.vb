@@ -23,6 +23,50 @@ Public Class ConversioneFormatiTest
         Assert.Equal({"150324 0830 00001234 E", "160324 1745 00000077 U"}, rilev)
     End Sub
 
+    <Fact>
+    Public Sub NativeInputAfterABlankFormatLineTakesNoTerminalFromTheRunBefore()
+        Dim fmt As String = Path.Combine(Dir, "format.dat"), riga As String = "20240315,083000,1,,00001234,00,0,1,"
+        File.WriteAllLines(fmt, {""}.Concat(File.ReadAllLines(fmt)))
+        Dim rilev() As String = Nothing, accessi() As String = Nothing, forzato() As String = Nothing
+        Using m As MAIN = Sample.OpenMain()
+            Sample.OnDialog(Sub(f)
+                                rilev = Sample.Converti(f, Dir, "ACCESSI", "RILEV", "0012000012341503202408301")
+                                accessi = Sample.Converti(f, Dir, "Native X1", "ACCESSI", riga)
+                                ' Forza nr terminale with the first terminal, Ingresso (0001).
+                                CType(Sample.Ctl(f, "cb_forzaTerm"), CheckBox).Checked = True
+                                forzato = Sample.Converti(f, Path.Combine(Dir, "TERM1"), "Native X1", "ACCESSI", riga)
+                                CType(Sample.Ctl(f, "btn_exit"), Button).PerformClick()
+                            End Sub)
+            m.ConversioneFileToolStripMenuItem.PerformClick()
+        End Using
+        ZGATECLIENT.My.MyProject.Forms.frmConversione = Nothing
+        Assert.Equal({"150324 0830 00001234 E"}, rilev)
+        Assert.Equal({"0000000012341503202408301"}, accessi)
+        Assert.Equal({"0001000012341503202408301"}, forzato)
+    End Sub
+
+    <Fact>
+    Public Sub UnwritableOutputIsReported()
+        Dim avviso As String = Nothing, uscita As String = Path.Combine(Dir, "manca", "x.out")
+        Using m As MAIN = Sample.OpenMain()
+            Sample.OnDialog(Sub(f)
+                                File.WriteAllLines(Path.Combine(Dir, "x.in"), {"150324 0830 00001234 E"})
+                                CType(Sample.Ctl(f, "cb_format_input"), ComboBox).SelectedItem = "RILEV"
+                                Sample.Ctl(f, "tb_sfd").Text = uscita
+                                Sample.Ctl(f, "tb_ofd").Text = Path.Combine(Dir, "x.in")
+                                Sample.OnDialog(Sub(d)
+                                                    avviso = d.Text & "|" & Sample.Message(d)
+                                                    Sample.Click("OK")(d)
+                                                End Sub)
+                                CType(Sample.Ctl(f, "btn_export"), Button).PerformClick()
+                                CType(Sample.Ctl(f, "btn_exit"), Button).PerformClick()
+                            End Sub)
+            m.ConversioneFileToolStripMenuItem.PerformClick()
+        End Using
+        ZGATECLIENT.My.MyProject.Forms.frmConversione = Nothing
+        Assert.Equal(aLingue(119) & "|" & uscita, avviso)
+    End Sub
+
     ''' <summary>
     ''' Opens frmFormati from MAIN (unlocked by the password), deletes row, answers the
     ''' confirmations and Salva; returns format.dat.
