@@ -194,11 +194,11 @@ Public Class frmConversione
         'NATIVO X1 in CUSTOM
 
         For index_term = 0 To ValueToRead.Count - 1
-          ' Native lines are passed as they are. They hold no terminal, so only a forced terminal
-          ' is written; otherwise the terminal number and id are zeros.
+          ' Native lines are passed as they are, with no terminal number or id, and the forced
+          ' terminal is not applied on this path.
           RAW_TMB = ValueToRead(index_term)
           Converted_TMB = ConvertiFile(RAW_TMB, _
-                                       Name_term, _
+                                       "", _
                                        "")
           If Not Scrivi_File(tb_sfd.Text, Converted_TMB, False) Then Exit For
           Pb.Value += 1

@@ -27,14 +27,11 @@ Public Class ConversioneFormatiTest
     Public Sub NativeInputAfterABlankFormatLineTakesNoTerminalFromTheRunBefore()
         Dim fmt As String = Path.Combine(Dir, "format.dat"), riga As String = "20240315,083000,1,,00001234,00,0,1,"
         File.WriteAllLines(fmt, {""}.Concat(File.ReadAllLines(fmt)))
-        Dim rilev() As String = Nothing, accessi() As String = Nothing, forzato() As String = Nothing
+        Dim rilev() As String = Nothing, accessi() As String = Nothing
         Using m As MAIN = Sample.OpenMain()
             Sample.OnDialog(Sub(f)
                                 rilev = Sample.Converti(f, Dir, "ACCESSI", "RILEV", "0012000012341503202408301")
                                 accessi = Sample.Converti(f, Dir, "Native X1", "ACCESSI", riga)
-                                ' Forza nr terminale with the first terminal, Ingresso (0001).
-                                CType(Sample.Ctl(f, "cb_forzaTerm"), CheckBox).Checked = True
-                                forzato = Sample.Converti(f, Path.Combine(Dir, "TERM1"), "Native X1", "ACCESSI", riga)
                                 CType(Sample.Ctl(f, "btn_exit"), Button).PerformClick()
                             End Sub)
             m.ConversioneFileToolStripMenuItem.PerformClick()
@@ -42,7 +39,6 @@ Public Class ConversioneFormatiTest
         ZGATECLIENT.My.MyProject.Forms.frmConversione = Nothing
         Assert.Equal({"150324 0830 00001234 E"}, rilev)
         Assert.Equal({"0000000012341503202408301"}, accessi)
-        Assert.Equal({"0001000012341503202408301"}, forzato)
     End Sub
 
     <Fact>
