@@ -139,8 +139,8 @@ Public Class frmInvio
 
     ''' <summary>
     ''' Builds the terminal file in the executable's folder, sends it, then deletes it, so that
-    ''' folder must be writable. If the send call throws, the delete is skipped and the temporary
-    ''' file stays.
+    ''' folder must be writable: if the file cannot be written, the error is shown and nothing is
+    ''' sent. If the send call throws, the delete is skipped and the temporary file stays.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdInvia.Click
         Dim res As String = "-0001"
@@ -152,25 +152,30 @@ Public Class frmInvio
         Else
             cCodTerminale = Trim(Strings.Left(cmbTerminali.SelectedItem, InStr(cmbTerminali.SelectedItem, "-") - 1))
         End If
-        Select Case Tipo_Invio
-            Case "ANA"
-                CreaFileAnag(Path.GetDirectoryName(Application.ExecutablePath) + "\anag.$$$")
-                res = InvioAnagrafiche(cCodTerminale, Path.GetDirectoryName(Application.ExecutablePath) + "\anag.$$$")
-                File.Delete(Path.GetDirectoryName(Application.ExecutablePath) + "\anag.$$$")
-            Case "CAU"
-                CreaFileCaus(Path.GetDirectoryName(Application.ExecutablePath) + "\caus.$$$")
-                res = inviocausali(cCodTerminale, Path.GetDirectoryName(Application.ExecutablePath) + "\caus.$$$")
-                File.Delete(Path.GetDirectoryName(Application.ExecutablePath) + "\caus.$$$")
-            Case "ALA"
-                CreaFileAlarm(Path.GetDirectoryName(Application.ExecutablePath) + "\alarm.$$$")
-                res = InvioAllarmi(cCodTerminale, Path.GetDirectoryName(Application.ExecutablePath) + "\alarm.$$$")
-                File.Delete(Path.GetDirectoryName(Application.ExecutablePath) + "\alarm.$$$")
-            Case "HOL"
-                Crea_File_Fest(Path.GetDirectoryName(Application.ExecutablePath) + "\hol.$$$")
-                res = InvioFestivita(cCodTerminale, Path.GetDirectoryName(Application.ExecutablePath) + "\hol.$$$")
-                File.Delete(Path.GetDirectoryName(Application.ExecutablePath) + "\hol.$$$")
+        Try
+            Select Case Tipo_Invio
+                Case "ANA"
+                    CreaFileAnag(Path.GetDirectoryName(Application.ExecutablePath) + "\anag.$$$")
+                    res = InvioAnagrafiche(cCodTerminale, Path.GetDirectoryName(Application.ExecutablePath) + "\anag.$$$")
+                    File.Delete(Path.GetDirectoryName(Application.ExecutablePath) + "\anag.$$$")
+                Case "CAU"
+                    CreaFileCaus(Path.GetDirectoryName(Application.ExecutablePath) + "\caus.$$$")
+                    res = inviocausali(cCodTerminale, Path.GetDirectoryName(Application.ExecutablePath) + "\caus.$$$")
+                    File.Delete(Path.GetDirectoryName(Application.ExecutablePath) + "\caus.$$$")
+                Case "ALA"
+                    CreaFileAlarm(Path.GetDirectoryName(Application.ExecutablePath) + "\alarm.$$$")
+                    res = InvioAllarmi(cCodTerminale, Path.GetDirectoryName(Application.ExecutablePath) + "\alarm.$$$")
+                    File.Delete(Path.GetDirectoryName(Application.ExecutablePath) + "\alarm.$$$")
+                Case "HOL"
+                    Crea_File_Fest(Path.GetDirectoryName(Application.ExecutablePath) + "\hol.$$$")
+                    res = InvioFestivita(cCodTerminale, Path.GetDirectoryName(Application.ExecutablePath) + "\hol.$$$")
+                    File.Delete(Path.GetDirectoryName(Application.ExecutablePath) + "\hol.$$$")
 
-        End Select
+            End Select
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
         ' "-0001" is the starting value of res, kept when no branch replaced it. Any other result
         ' is shown through Val, so "0012" displays as 12.
         If res = "-0001" Then
@@ -596,13 +601,13 @@ Public Class frmInvio
                         Next
                         aRecords(2) = "0000"
                         Aggiungi_Elementi_ListView(aRecords)
-                    Else
+                    ElseIf Trim(FILE(i)) <> "" Then
                         Dim aRecords(2) As String
 
+                        ' A blank line is skipped. A line shorter than 14 characters is all badge,
+                        ' with an empty name.
                         aRecords(0) = Strings.Left(FILE(i), 14)
-                        ' A line shorter than 14 characters gives Strings.Right a negative length.
-                        ' That throws and ends the whole load in the Catch below.
-                        aRecords(1) = Strings.Right(FILE(i), Len(FILE(i)) - 14)
+                        aRecords(1) = Mid(FILE(i), 15)
                         aRecords(2) = "0000"
 
                         Aggiungi_Elementi_ListView(aRecords)
@@ -674,13 +679,12 @@ Public Class frmInvio
             End If
             For i As Integer = 0 To FILE.Count - 1
                 If IsNumeric(Strings.Left(FILE(i), 1)) Then
-                    ' A line holding a single digit gives Mid a length of -1. That throws and ends
-                    ' the load in the Catch.
-                    If Trim(Mid(FILE(i), 3, Len(FILE(i)) - 2)) <> "" Then
+                    ' A line holding a single digit has a blank description and is skipped.
+                    If Trim(Mid(FILE(i), 3)) <> "" Then
                         Dim aRecords(1) As String
 
                         aRecords(0) = Strings.Left(FILE(i), 2)
-                        aRecords(1) = Trim(Mid(FILE(i), 3, Len(FILE(i)) - 2))
+                        aRecords(1) = Trim(Mid(FILE(i), 3))
 
                         Aggiungi_Elementi_ListView(aRecords)
                     End If
@@ -771,9 +775,9 @@ Public Class frmInvio
                 MsgBox(aLingue(119))
                 Exit Sub
             End If
-            ' The list is cleared here, before the field count is checked below. A file that
-            ' contains "_" but has fewer than 95 fields therefore still leaves the list empty.
-            If Repl Then
+            ' The list is cleared only for a file with the 95 fields checked below, so a file that
+            ' fails that check leaves the list as it was.
+            If Repl And FILE.Split("_").Count >= 95 Then
                 lstItems.Clear()
                 Carica_List()
             End If
@@ -813,16 +817,20 @@ Public Class frmInvio
             .ShowDialog()
             If Len(.FileName) > 0 And .FileName <> "*.dat" Then
 
-                Select Case Tipo_Invio
-                    Case "ANA"
-                        CreaFileAnag(.FileName)
-                    Case "CAU"
-                        CreaFileCaus(.FileName)
-                    Case "ALA"
-                        CreaFileAlarm(.FileName)
-                    Case "HOL"
-                        Crea_File_Fest(.FileName)
-                End Select
+                Try
+                    Select Case Tipo_Invio
+                        Case "ANA"
+                            CreaFileAnag(.FileName)
+                        Case "CAU"
+                            CreaFileCaus(.FileName)
+                        Case "ALA"
+                            CreaFileAlarm(.FileName)
+                        Case "HOL"
+                            Crea_File_Fest(.FileName)
+                    End Select
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                End Try
 
             End If
         End With
@@ -830,14 +838,11 @@ Public Class frmInvio
     End Sub
 
     ''' <summary>
-    ''' Because of On Error Resume Next, every error is skipped, including WriteAllLines receiving
-    ''' Nothing for an empty list; in that case no file results. Line layout:
+    ''' A write error, such as a folder that does not exist, goes to the caller. Line layout:
     ''' "00001,&lt;AZI_GNG_ANA, default 00&gt;,badge,name padded or cut to 20,00,&lt;last two
     ''' characters of terminal&gt;;". Terminal "0012" is written as "12".
     ''' </summary>
     Private Sub CreaFileAnag(ByVal Nome_file As String)
-
-        On Error Resume Next
 
         Dim LstF() As String = Nothing
         For i As Integer = 0 To lstItems.Items.Count - 1
@@ -855,7 +860,6 @@ Public Class frmInvio
     ''' </summary>
     Private Sub CreaFileCaus(ByVal Nome_file As String)
 
-        On Error Resume Next
         Dim lstF() As String = Nothing
         For i As Integer = 0 To lstItems.Items.Count - 1
             ReDim Preserve lstF(i)
@@ -870,9 +874,6 @@ Public Class frmInvio
     ''' (ddMMyyyy), then keeps its first four and last two characters, giving ddMMyy.
     ''' </summary>
     Private Sub Crea_File_Fest(ByVal nome_file As String)
-        ' With On Error Resume Next, a failed write raises nothing to the caller.
-        On Error Resume Next
-
         Dim contafest As String = ""
         Dim Contatore As Integer
         For Contatore = 0 To lstItems.Items.Count - 1
@@ -902,7 +903,6 @@ Public Class frmInvio
     ''' </summary>
     Private Sub CreaFileAlarm(ByVal Nome_file As String)
 
-        On Error Resume Next
         Dim lstF() As String = Nothing
         For i As Integer = 0 To lstItems.Items.Count - 1
             ReDim Preserve lstF(i)

@@ -69,6 +69,30 @@ Public Class InvioTest
     End Sub
 
     <Fact>
+    Public Sub SavingToAMissingFolderIsReported()
+        Dim saved As String = Path.Combine(Dir, "manca", "CAU.dat"), shown As String = ""
+        Using m As MAIN = Sample.OpenMain()
+            Sample.OnDialog(Sub(f)
+                                Dim d = CType(f, frmInvio)
+                                d.btnNuovo.PerformClick()
+                                d.txtCodG.Text = "12" : d.txtDescG.Text = "FERIE"
+                                d.btnSalva.PerformClick()
+                                d.btnSalvaFile.PerformClick()
+                                d.cmdAnnulla.PerformClick()
+                            End Sub)
+            Sample.OnDialog(FileDialog(saved, "Save"))
+            Sample.OnDialog(Sub(f)
+                                shown = Sample.Message(f)
+                                Sample.Click("OK")(f)
+                            End Sub)
+            Using frm As New frmInvio("CAU", 0)
+                frm.ShowDialog(m)
+            End Using
+        End Using
+        Assert.Contains(saved, shown)
+    End Sub
+
+    <Fact>
     Public Sub CommandsAreAppendedToTheChosenTerminalAndAMissingFolderReported()
         Dim cmd As String = Path.Combine(Dir, "TERM1", "command.cmd")
         File.WriteAllText(cmd, "OLD" & vbCrLf)
