@@ -246,10 +246,11 @@ Public Class MAIN
             ' The result code is written unless Err_Param is set, which has written "-0001" already.
             If Not Err_Param Then Scrivi_Intmen(n_timb)
             ' When WCMDG_ENABLED is "Y" and WCMDG_PATH exists, that program is started with the
-            ' same two arguments after the command has run.
+            ' same two arguments after the command has run. Each is quoted, and a trailing backslash
+            ' is doubled so that it does not escape the closing quote.
             If GetINIString("WCMDG_ENABLED", "", "SETUP", Path.GetDirectoryName(Application.ExecutablePath) & "\ZCLIENT.ini") = "Y" Then
                 If File.Exists(GetINIString("WCMDG_PATH", "", "SETUP", Path.GetDirectoryName(Application.ExecutablePath) & "\ZCLIENT.ini")) Then
-                    Shell(GetINIString("WCMDG_PATH", "", "SETUP", Path.GetDirectoryName(Application.ExecutablePath) & "\ZCLIENT.ini") & " " & My.Application.CommandLineArgs.Item(0) & " " & My.Application.CommandLineArgs.Item(1), AppWinStyle.MinimizedFocus)
+                    Shell("""" & GetINIString("WCMDG_PATH", "", "SETUP", Path.GetDirectoryName(Application.ExecutablePath) & "\ZCLIENT.ini") & """ """ & My.Application.CommandLineArgs.Item(0) & """ """ & My.Application.CommandLineArgs.Item(1) & If(My.Application.CommandLineArgs.Item(1).EndsWith("\"), "\", "") & """", AppWinStyle.MinimizedFocus)
                 End If
 
             End If
@@ -271,7 +272,7 @@ Public Class MAIN
 
             If GetINIString("WCMDG_ENABLED", "", "SETUP", Path.GetDirectoryName(Application.ExecutablePath) & "\ZCLIENT.ini") = "Y" Then
                 If File.Exists(GetINIString("WCMDG_PATH", "", "SETUP", Path.GetDirectoryName(Application.ExecutablePath) & "\ZCLIENT.ini")) Then
-                    Shell(GetINIString("WCMDG_PATH", "", "SETUP", Path.GetDirectoryName(Application.ExecutablePath) & "\ZCLIENT.ini") & " " & My.Application.CommandLineArgs.Item(0), AppWinStyle.MinimizedFocus)
+                    Shell("""" & GetINIString("WCMDG_PATH", "", "SETUP", Path.GetDirectoryName(Application.ExecutablePath) & "\ZCLIENT.ini") & """ """ & My.Application.CommandLineArgs.Item(0) & """", AppWinStyle.MinimizedFocus)
                 End If
 
             End If
@@ -346,6 +347,7 @@ Public Class MAIN
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim i As Integer, str_All_timb As String, str_Num_Timb As String, str_File_INI As String, append As Boolean, nTERM_OK As Integer, nTERM_KO As Integer
+        Dim Sezioni As New List(Of String)
         ' The timer is stopped while refreshing, because this method is also called directly from
         ' buttons and menus. Re-enabling it at the end restarts the interval count.
         Timer1.Enabled = False
@@ -386,6 +388,7 @@ Public Class MAIN
                 Do While (Not str_File_INI Is Nothing)
                     If Microsoft.VisualBasic.Left(str_File_INI, 1) = "[" Then
                         If str_File_INI.Contains(":") Then
+                            Sezioni.Add(Replace(str_File_INI, "[", "").Replace("]", ""))
                             If Not Array_TERM Is Nothing Then
                                 For i = 0 To Array_TERM.Count - 1
                                     ' This loop searches for the terminal by MAC address. When
@@ -454,11 +457,11 @@ Public Class MAIN
             If Not Array_TERM Is Nothing Then
 
 
-                ' A terminal whose section no longer has TERM_NR is taken as removed from the
-                ' file. The array is then dropped and rebuilt by running this refresh again from
-                ' the start. The indices stored in item Tags are reassigned by that rebuild.
+                ' A terminal whose section was not read above has been removed from the file. The
+                ' array is then dropped and rebuilt by running this refresh again from the start.
+                ' The indices stored in item Tags are reassigned by that rebuild.
                 For i = 0 To Array_TERM.Count - 1
-                    If GetINIString("TERM_NR", "", Array_TERM(i).Mac_Address, ZGATE_File_INI) = "" Then
+                    If Not Sezioni.Contains(Array_TERM(i).Mac_Address) Then
                         Timer1.Enabled = False
                         Array_TERM = Nothing
 

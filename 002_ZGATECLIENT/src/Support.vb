@@ -354,13 +354,16 @@ Public Class Support
                         ' Lock.lck sits in the terminal folder while the record file is read,
                         ' appended and deleted.
                         File.WriteAllText(MAIN.Array_TERM(i_Term).Path & "Lock.lck", "")
-                        Testo = File.ReadAllText(PATH_TMB)
-                        nrectot += File.ReadAllLines(PATH_TMB).Count
-                        ' Records from every matching terminal are added to the end of one output
-                        ' file, in terminal order.
-                        File.AppendAllText(File_Da_Creare, Testo)
-                        File.Delete(PATH_TMB)
-                        File.Delete(MAIN.Array_TERM(i_Term).Path & "\Lock.lck")
+                        Try
+                            Testo = File.ReadAllText(PATH_TMB)
+                            nrectot += File.ReadAllLines(PATH_TMB).Count
+                            ' Records from every matching terminal are added to the end of one
+                            ' output file, in terminal order.
+                            File.AppendAllText(File_Da_Creare, Testo)
+                            File.Delete(PATH_TMB)
+                        Finally
+                            File.Delete(MAIN.Array_TERM(i_Term).Path & "\Lock.lck")
+                        End Try
                     End If
 
                 End If
@@ -545,7 +548,7 @@ Public Class Support
     End Function
     Public Shared Function LoadStringhe(ByVal Codice As Integer) As String
         'LIBERA!
-        Dim index As Int16
+        Dim index As Int16 = Codice
 
         If index < 0 Or index > UBound(aLingue) Then
 

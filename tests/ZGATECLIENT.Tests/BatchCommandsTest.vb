@@ -11,6 +11,25 @@ Public Class BatchCommandsTest
     End Sub
 
     <Fact>
+    Public Sub BatchStartsTheConfiguredProgramWithItsArgumentsWhole()
+        Dim list As String = Path.Combine(Dir, "con spazi", "ana.txt"), args As String = Path.Combine(Dir, "args.txt")
+        Dim prog As String = Path.Combine(Dir, "wcmd gong", "wcmdg.sh")
+        Directory.CreateDirectory(Path.GetDirectoryName(list))
+        Directory.CreateDirectory(Path.GetDirectoryName(prog))
+        File.WriteAllLines(list, {"00000001 ROSSI"})
+        File.WriteAllText(prog, "#!/bin/sh" & vbLf & "printf '%s\n' ""$@"" > """ & args & """" & vbLf)
+        Shell("chmod +x """ & prog & """", AppWinStyle.Hide, True)
+        WriteINIString("SETUP", "WCMDG_ENABLED", "Y", Path.Combine(BinDir, "ZCLIENT.ini"))
+        WriteINIString("SETUP", "WCMDG_PATH", prog, Path.Combine(BinDir, "ZCLIENT.ini"))
+        Assert.Equal("00001", Batch("-N0002", """-T" & list & """"))
+        For i As Integer = 1 To 100
+            If File.Exists(args) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal({"-N0002", "-T" & list}, File.ReadAllLines(args))
+    End Sub
+
+    <Fact>
     Public Sub BatchDeleteEmployeesEndsItsLastCommandLine()
         Assert.Equal("00000", Batch("-N0002", "-K"))
         Assert.Equal("00000", Batch("-N0002", "-GD"))

@@ -74,6 +74,17 @@ Public Class MonitorTest
     End Sub
 
     <Fact>
+    Public Sub TerminalWithoutNumberIsListedAndRemovedSectionDropped()
+        WriteINIString("00:11:22:33:44:09", "NAME", "Nuovo", Ini)
+        Using m As MAIN = Sample.OpenMain()
+            Assert.Equal({"Ingresso", "Magazzino", "Nuovo"}, Nomi(m))
+            DeleteKey("00:11:22:33:44:02", "", Ini)
+            m.btnAggiorna.PerformClick()
+            Assert.Equal({"Ingresso", "Nuovo"}, Nomi(m))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ConfigurazioneWebHandsTheAddressToTheBrowser()
         WriteINIString("00:11:22:33:44:01", "IP_ADD", "10.1.2.3", Ini)
         ' xdg-open hands the address to the program named in BROWSER: here a script that writes it.

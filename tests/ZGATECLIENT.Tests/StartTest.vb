@@ -16,6 +16,14 @@ Public Class StartTest
     End Sub
 
     <Fact>
+    Public Sub LoadStringheGivesTheStringOfItsCode()
+        Sample.Prepare()
+        Using m As MAIN = Sample.OpenMain()
+            Assert.Equal("Terminale", LoadStringhe(20))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub IniLookupGoesTerminalThenGroupThenGlobal()
         Dim ini As String = Path.Combine(Sample.Prepare(), "Z-GATE.ini")
         WriteINIString("REPARTO1", "KEEP_ALIVE_INTERVAL", "20", ini)
