@@ -135,6 +135,7 @@ Public Class frmServizio
             If FindDir.SelectedPath = Path.GetDirectoryName(Application.ExecutablePath) Then
                 MsgBox("Impossibile installare il servizio nella cartella corrente!")
                 FindDir.ShowDialog()
+                If FindDir.SelectedPath <> Path.GetDirectoryName(Application.ExecutablePath) Then txtZGATE.Text = FindDir.SelectedPath
             Else
                 txtZGATE.Text = FindDir.SelectedPath
                 txtZGATE.Focus()
@@ -262,7 +263,7 @@ Public Class frmServizio
                 ' "D:\Svc\\Z-GATE.exe"; Windows path handling accepts the doubled separator.
                 If Strings.Right(txtZGATE.Text, 1) <> "\" Then txtZGATE.Text = txtZGATE.Text & "\"
 
-                If txtZGATE.Text <> Path.GetDirectoryName(Application.ExecutablePath) Then
+                If txtZGATE.Text <> Path.GetDirectoryName(Application.ExecutablePath) & "\" Then
 
                     If Copia_File_ZGATE(txtZGATE.Text, txtPorta.Text) = True Then
                         ' Checks that the exe really landed before it is run with -i.
@@ -300,7 +301,7 @@ Public Class frmServizio
         If chkZPORTAL.Checked = True Then
             If txtZGATE.Text <> "" Then
                 If Strings.Right(txtZGATE.Text, 1) <> "\" Then txtZGATE.Text = txtZGATE.Text & "\"
-                If txtZGATE.Text <> Path.GetDirectoryName(Application.ExecutablePath) Then
+                If txtZGATE.Text <> Path.GetDirectoryName(Application.ExecutablePath) & "\" Then
                     If System.IO.File.Exists(txtZGATE.Text & "Z-GATE.ini") = True Then
                         If Copia_File_ZPORTAL(txtZGATE.Text) = True Then
                             If System.IO.File.Exists(txtZGATE.Text & "Z-PORTAL.exe") = True Then
@@ -392,7 +393,7 @@ Public Class frmServizio
     ''' <summary>
     ''' Resource names are the assembly name plus the file name, which assumes the root namespace
     ''' equals the assembly name. A missing resource gives Nothing, a reader constructor throws, and
-    ''' the function returns False.
+    ''' the function shows the error and returns False.
     ''' </summary>
     Private Function Copia_File_ZGATE(ByVal DEST As String, ByVal Porta As String) As Boolean
         Try
@@ -465,6 +466,7 @@ Public Class frmServizio
 
             Return True
         Catch ex As Exception
+            MsgBox(ex.Message)
             Return False
         End Try
     End Function
@@ -489,6 +491,7 @@ Public Class frmServizio
             File.WriteAllText(DEST & "\InstallZP.txt", txtNomeZP.Text)
             Return True
         Catch ex As Exception
+            MsgBox(ex.Message)
             Return False
         End Try
     End Function
@@ -507,18 +510,21 @@ Public Class frmServizio
     End Function
 
     ''' <summary>
-    ''' Polls until the Running state matches the request, calling DoEvents so the form keeps
-    ''' painting. There is no timeout.
+    ''' Polls while the service is starting or stopping, calling DoEvents so the form keeps
+    ''' painting. There is no timeout. If the Running state then differs from the request (a start
+    ''' that ended Stopped), it throws, and the caller shows that the service could not be started
+    ''' or stopped.
     ''' </summary>
     Private Sub Attendi_Cambio_Stato(ByVal Nome_Servizio As String, ByVal bAvvia As Boolean)
         Dim bResult As Boolean
+        Dim bInCorso As Boolean = True
 
         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.WaitCursor
         Application.DoEvents()
 
         'USAAVVIA PER CAMBIARE IL FLAG SUL WARNING 
         bAvvia = bAvvia
-        While bResult = Not bAvvia
+        While bInCorso
             ' A new controller on every pass, because ServiceController caches Status until
             ' Refresh is called.
             Dim sTest As New System.ServiceProcess.ServiceController(Nome_Servizio)
@@ -526,10 +532,12 @@ Public Class frmServizio
                 bResult = True
             Else : bResult = False
             End If
+            bInCorso = sTest.Status = ServiceProcess.ServiceControllerStatus.StartPending Or sTest.Status = ServiceProcess.ServiceControllerStatus.StopPending
             Application.DoEvents()
         End While
         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
         Application.DoEvents()
+        If bResult <> bAvvia Then Throw New InvalidOperationException()
     End Sub
 
     Public Sub New()
@@ -572,8 +580,10 @@ Public Class frmServizio
         Dim StrValue As String
         If lstServices.SelectedItems.Count = 0 Then Exit Sub
         ' ImagePath may be quoted. The quotes are removed so the folder and file name can be split
-        ' from it.
-        StrValue = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\services\" & lstServices.SelectedItems(0).Text, "ImagePath", Nothing).ToString.Replace("""", "")
+        ' from it. A service removed since the list was filled has none, and shows nothing.
+        StrValue = CStr(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\services\" & lstServices.SelectedItems(0).Text, "ImagePath", Nothing))
+        If StrValue Is Nothing Then Exit Sub
+        StrValue = StrValue.Replace("""", "")
         Dim DIR, NameFILE As String
         DIR = Path.GetDirectoryName(StrValue) & "\"
         NameFILE = Replace(StrValue, DIR, "")

@@ -24,6 +24,10 @@ Public Class SetupTests
         Esegui("AvviaFerma")
     End Sub
 
+    <Fact> Public Sub AvvioFallito()
+        Esegui("AvvioFallito")
+    End Sub
+
     <Fact> Public Sub Rimuovi()
         Esegui("Rimuovi")
     End Sub
@@ -149,11 +153,29 @@ Public Class Scenari
         Assert.True(F.btnRemove.Enabled)
     End Sub
 
+    Public Sub AvvioFallito()
+        Dim itm As ListViewItem = Installa(Cartella(), "18005", False)
+        ' The service stops again as soon as it is started, as one that fails at start does (on the
+        ' first message handled after the click); after 5 s it runs, so a wait that missed the failure ends.
+        Dim sc As New System.ServiceProcess.ServiceController("Z-GATE ON PORT 18005")
+        Dim rilascio As New Timer With {.Interval = 5000}
+        AddHandler rilascio.Tick, Sub() sc.Start()
+        rilascio.Start()
+        F.BeginInvoke(New MethodInvoker(Sub() sc.Stop()))
+        F.StartServizioToolStripMenuItem.PerformClick()
+        rilascio.Stop()
+        Assert.Equal("Il servizio non può essere avviato", Messaggi.Last())
+        Assert.Equal(1, itm.ImageIndex)
+        Assert.True(F.btnRemove.Enabled)
+    End Sub
+
     Public Sub Rimuovi()
         Installa(Cartella(), "18004", False)
         F.btnRemove.PerformClick()
         Assert.Equal(3, Messaggi.Count) ' the install message and the two questions answered Yes
         Attendi(Function() ImagePath("Z-GATE ON PORT 18004") Is Nothing)
+        ' The list was filled again before the service exe removed the service: selecting it shows nothing.
+        F.lstServices.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "Z-GATE ON PORT 18004").Selected = True
         F.ListServices()
         Assert.DoesNotContain(F.lstServices.Items.Cast(Of ListViewItem), Function(i) i.Text = "Z-GATE ON PORT 18004")
     End Sub
