@@ -6,7 +6,7 @@ Public Class frmServizio
     Private Z_GATE As String
 
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmServizio_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Z_GATE is used three ways: as the text searched for in service paths, as the base name
         ' of the copied exe and INI, and as the switch between format.dat and tformat.dat in
         ' Copia_File_ZGATE.
@@ -105,7 +105,7 @@ Public Class frmServizio
     End Function
 
 
-    Private Sub ApriFirewall2(ByVal PortaDaAprire As String, ByVal NomeServizio As String)
+    Private Sub ApriFirewall(ByVal PortaDaAprire As String, ByVal NomeServizio As String)
         Try
             ' Late-bound COM calls on Object, so this only compiles with Option Strict Off. Errors
             ' are shown here and not passed on, so the install is still reported as successful.
@@ -118,7 +118,7 @@ Public Class frmServizio
             portObj.Scope = 0 'NET_FW_SCOPE_ALL; allow connection request from any computer
             portObj.Name = NomeServizio
             portObj.Enabled = True ' enable the port
-            Dim myFwPort = fwProfile.GloballyOpenPorts.Add(portObj) 'add port to ports collection
+            fwProfile.GloballyOpenPorts.Add(portObj) 'add port to ports collection
         Catch ex As Exception
             MsgBox(ex.ToString())
         End Try
@@ -268,12 +268,11 @@ Public Class frmServizio
                     If Copia_File_ZGATE(txtZGATE.Text, txtPorta.Text) = True Then
                         ' Checks that the exe really landed before it is run with -i.
                         If System.IO.File.Exists(txtZGATE.Text & Z_GATE & ".exe") = True Then
-                            Dim x As Boolean = InstallaServizio(txtZGATE.Text & Z_GATE & ".exe")
-                            If x = True Then
+                            If InstallaServizio(txtZGATE.Text & Z_GATE & ".exe") Then
                                 ' The firewall rule is named after the service and only added once
                                 ' the installer has been launched.
                                 If chkFirewall.Checked = True Then
-                                    ApriFirewall2(txtPorta.Text, txtNomeZG.Text)
+                                    ApriFirewall(txtPorta.Text, txtNomeZG.Text)
                                 End If
                                 MsgBox(Z_GATE & " installato correttamente")
                                 ListServices()
@@ -305,8 +304,7 @@ Public Class frmServizio
                     If System.IO.File.Exists(txtZGATE.Text & "Z-GATE.ini") = True Then
                         If Copia_File_ZPORTAL(txtZGATE.Text) = True Then
                             If System.IO.File.Exists(txtZGATE.Text & "Z-PORTAL.exe") = True Then
-                                Dim x As Boolean = InstallaServizio(txtZGATE.Text & "Z-PORTAL.exe")
-                                If x = True Then
+                                If InstallaServizio(txtZGATE.Text & "Z-PORTAL.exe") Then
                                     MsgBox("Z-PORTAL installato correttamente")
                                     ListServices()
                                     cmdSalva.Enabled = False
@@ -348,8 +346,7 @@ Public Class frmServizio
                 If chkZGATE.Checked = True Then
                     If System.IO.File.Exists(txtZGATE.Text & Z_GATE & ".exe") = True Then
                         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.WaitCursor
-                        Dim x As Boolean = RimuoviServizio(txtZGATE.Text & Z_GATE & ".exe")
-                        If x = True Then
+                        If RimuoviServizio(txtZGATE.Text & Z_GATE & ".exe") Then
                             ListServices()
                             txtIP.Text = ""
                             txtPorta.Text = ""
@@ -367,8 +364,7 @@ Public Class frmServizio
                 ElseIf chkZPORTAL.Checked = True Then
                     If System.IO.File.Exists(txtZGATE.Text & "Z-PORTAL.exe") = True Then
                         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.WaitCursor
-                        Dim x As Boolean = RimuoviServizio(txtZGATE.Text & "Z-PORTAL.exe")
-                        If x = True Then
+                        If RimuoviServizio(txtZGATE.Text & "Z-PORTAL.exe") Then
                             ListServices()
                             txtIP.Text = ""
                             txtPorta.Text = ""
@@ -402,7 +398,7 @@ Public Class frmServizio
             Dim streamText As String
             Dim Asm As System.Reflection.Assembly
             Asm = System.Reflection.Assembly.GetEntryAssembly()
-            Dim AsmName As String = Asm.GetName().Name.ToString
+            Dim AsmName As String = Asm.GetName().Name
 
             If Z_GATE = "Z-GATE" Then
                 Using stream As StreamReader = New StreamReader(Asm.GetManifestResourceStream(AsmName & ".format.dat"))
@@ -458,11 +454,7 @@ Public Class frmServizio
                 WriteINIString("GLOBAL", "OUTPUT_PATH", DEST & "\", DEST & "\" & Z_GATE & ".ini")
             End If
 
-            If Z_GATE = "Z-GATE" Then
-                File.WriteAllText(DEST & "\Install.txt", txtNomeZG.Text)
-            Else
-                File.WriteAllText(DEST & "\Install.txt", txtNomeZG.Text)
-            End If
+            File.WriteAllText(DEST & "\Install.txt", txtNomeZG.Text)
 
             Return True
         Catch ex As Exception
@@ -481,7 +473,7 @@ Public Class frmServizio
             Dim buffer() As Byte
             Dim Asm As System.Reflection.Assembly
             Asm = System.Reflection.Assembly.GetEntryAssembly()
-            Dim AsmName As String = Asm.GetName().Name.ToString
+            Dim AsmName As String = Asm.GetName().Name
             iStream = Assembly.GetExecutingAssembly().GetManifestResourceStream(AsmName & ".Z-PORTAL.exe")
 
             Using oReader As BinaryReader = New BinaryReader(iStream)
@@ -522,8 +514,6 @@ Public Class frmServizio
         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.WaitCursor
         Application.DoEvents()
 
-        'USAAVVIA PER CAMBIARE IL FLAG SUL WARNING 
-        bAvvia = bAvvia
         While bInCorso
             ' A new controller on every pass, because ServiceController caches Status until
             ' Refresh is called.
@@ -576,7 +566,7 @@ Public Class frmServizio
         End If
     End Sub
 
-    Private Sub lstServices_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstServices.SelectedIndexChanged
+    Private Sub lstServices_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstServices.SelectedIndexChanged
         Dim StrValue As String
         If lstServices.SelectedItems.Count = 0 Then Exit Sub
         ' ImagePath may be quoted. The quotes are removed so the folder and file name can be split
@@ -634,7 +624,7 @@ Public Class frmServizio
             End If
         End If
         ' The "ZG" prefix on Tag maps back to the type names that Aggiorna_Stato tests.
-        Aggiorna_Stato(lstServices.SelectedItems(0).Text, CStr(IIf(Strings.Left(CStr(lstServices.SelectedItems(0).Tag), 2) = "ZG", Z_GATE, "Z-PORTAL")))
+        Aggiorna_Stato(lstServices.SelectedItems(0).Text, If(Strings.Left(CStr(lstServices.SelectedItems(0).Tag), 2) = "ZG", Z_GATE, "Z-PORTAL"))
     End Sub
     Private Sub StopServizioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopServizioToolStripMenuItem.Click
         Start_Stop(False)
