@@ -28,7 +28,7 @@ Public Class MAIN
     ''' </summary>
     Public Shared Array_TERM() As TERMINALI, Array_Gruppi() As String
     Public Shared ZGATE_File_INI As String
-    Private Sub ExitToolsStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         If MsgBox(aLingue(15) & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then Me.Close()
     End Sub
     Private Sub MAIN_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
@@ -761,21 +761,21 @@ Public Class MAIN
 
     End Sub
 
-    Private Sub btnEsci_Click_1(sender As System.Object, e As System.EventArgs) Handles btnEsci.Click
+    Private Sub btnEsci_Click(sender As System.Object, e As System.EventArgs) Handles btnEsci.Click
         If MsgBox(aLingue(15) & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then Me.Close()
     End Sub
 
-    Private Sub btnFormati_Click_1(sender As System.Object, e As System.EventArgs) Handles btnFormati.Click
+    Private Sub btnFormati_Click(sender As System.Object, e As System.EventArgs) Handles btnFormati.Click
         Dim frm As New frmFormati
         frm.ShowDialog(Me)
     End Sub
 
-    Private Sub btnConfig_Click_1(sender As System.Object, e As System.EventArgs) Handles btnConfig.Click
+    Private Sub btnConfig_Click(sender As System.Object, e As System.EventArgs) Handles btnConfig.Click
         Dim frm As New FrmConfig(0)
         frm.ShowDialog(Me)
     End Sub
 
-    Private Sub btnServizio_Click_1(sender As System.Object, e As System.EventArgs) Handles btnServizio.Click
+    Private Sub btnServizio_Click(sender As System.Object, e As System.EventArgs) Handles btnServizio.Click
         Dim frm As New frmServizio
         frm.ShowDialog(Me)
     End Sub
