@@ -346,7 +346,7 @@ Public Class MAIN
         frm.ShowDialog(Me)
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim i As Integer, str_All_timb As String, str_Num_Timb As String, str_File_INI As String, append As Boolean, nTERM_OK As Integer, nTERM_KO As Integer
+        Dim i As Integer, str_All_timb As String, str_Num_Timb As String, str_File_INI As String, found As Boolean, nTERM_OK As Integer, nTERM_KO As Integer
         Dim Sezioni As New List(Of String)
         ' The timer is stopped while refreshing, because this method is also called directly from
         ' buttons and menus. Re-enabling it at the end restarts the interval count.
@@ -395,17 +395,17 @@ Public Class MAIN
                                     ' nothing matches, the For variable ends at Array_TERM.Count,
                                     ' so the ReDim Preserve below grows the array by exactly one
                                     ' slot.
-                                    append = Array_TERM(i).Mac_Address = Replace(str_File_INI, "[", "").Replace("]", "")
-                                    If append Then
+                                    found = Array_TERM(i).Mac_Address = Replace(str_File_INI, "[", "").Replace("]", "")
+                                    If found Then
                                         Exit For
                                     Else
-                                        append = False
+                                        found = False
                                     End If
 
                                 Next
                             End If
 
-                            If append = False Then
+                            If found = False Then
                                 ' With no array yet, i still holds a value from an earlier loop,
                                 ' so it is reset so that the first terminal lands at index 0.
                                 If Array_TERM Is Nothing Then
