@@ -530,7 +530,7 @@ Public Class MAIN
                         nTERM_OK = nTERM_OK + 1
                         If rbTutti.Checked Or rbOk.Checked Then
                             If idx = -1 Then
-                                Dim grp As ListViewGroup = lstTerminali.Groups.Add(Array_TERM(i).Group, Array_TERM(i).Group)
+                                lstTerminali.Groups.Add(Array_TERM(i).Group, Array_TERM(i).Group)
                                 idx = lstTerminali.Groups.Count - 1
                             End If
                             Call Crea_Elementi_List_View(i, idx, str_All_timb, 0, selected, str_Num_Timb)
@@ -539,7 +539,7 @@ Public Class MAIN
                         nTERM_KO = nTERM_KO + 1
                         If rbTutti.Checked Or rbKO.Checked Then
                             If idx = -1 Then
-                                Dim grp As ListViewGroup = lstTerminali.Groups.Add(Array_TERM(i).Group, Array_TERM(i).Group)
+                                lstTerminali.Groups.Add(Array_TERM(i).Group, Array_TERM(i).Group)
                                 idx = lstTerminali.Groups.Count - 1
                             End If
                             If Array_TERM(i).Warning = 1 Then
@@ -721,7 +721,7 @@ Public Class MAIN
         If Not File.Exists(Path.GetDirectoryName(Application.ExecutablePath) & "\Lang.ini") Then
             Dim contenutoIni As String
             Dim info As System.Reflection.Assembly = System.Reflection.Assembly.GetEntryAssembly()
-            Dim root As String = info.GetName().Name.ToString
+            Dim root As String = info.GetName().Name
 
             Using strReader As New StreamReader(info.GetManifestResourceStream(root & ".Lang.ini"), System.Text.Encoding.Unicode)
                 contenutoIni = strReader.ReadToEnd()
