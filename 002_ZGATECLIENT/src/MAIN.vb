@@ -1016,7 +1016,7 @@ Public Class MAIN
 
     Private Sub RiceviToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles RiceviToolStripMenuItem.Click
         If Directory.Exists(Array_TERM(lstTerminali.SelectedItems(0).Tag).Path) Then
-            Cancella(Array_TERM(lstTerminali.SelectedItems(0).Tag).Path & "command.cmd", "RECEIVE TMB" & vbCrLf)
+            Accoda_Comandi(Array_TERM(lstTerminali.SelectedItems(0).Tag).Path & "command.cmd", "RECEIVE TMB" & vbCrLf)
             MsgBox(aLingue(104))
 
         Else

@@ -235,7 +235,7 @@ Public Class Support
 
             If MAIN.Array_TERM(i_Term).Nr_Term = N_TERM Or N_TERM = "0000" Then
                 If Directory.Exists(MAIN.Array_TERM(i_Term).Path) Then
-                    Cancella(MAIN.Array_TERM(i_Term).Path & "command.cmd", "SETPAR [AccessControl]" & vbTab & vbTab & "Enabled=0" & vbCrLf & "DEL USERS.TXT" & vbCrLf & "DEL CARDS.TXT" & vbCrLf & "DEL CARDRNGE.TXT" & vbCrLf)
+                    Accoda_Comandi(MAIN.Array_TERM(i_Term).Path & "command.cmd", "SETPAR [AccessControl]" & vbTab & vbTab & "Enabled=0" & vbCrLf & "DEL USERS.TXT" & vbCrLf & "DEL CARDS.TXT" & vbCrLf & "DEL CARDRNGE.TXT" & vbCrLf)
                 Else
                     ' messaggio is only set when a folder is missing. Otherwise it keeps the
                     ' caller's value.
@@ -251,7 +251,7 @@ Public Class Support
 
             If MAIN.Array_TERM(i_Term).Nr_Term = N_TERM Or N_TERM = "0000" Then
                 If Directory.Exists(MAIN.Array_TERM(i_Term).Path) Then
-                    Cancella(MAIN.Array_TERM(i_Term).Path & "command.cmd", "DEL CALENDARS.TXT" & vbCrLf)
+                    Accoda_Comandi(MAIN.Array_TERM(i_Term).Path & "command.cmd", "DEL CALENDARS.TXT" & vbCrLf)
                 Else
                     messaggio = aLingue(120)
                 End If
@@ -265,7 +265,7 @@ Public Class Support
 
             If MAIN.Array_TERM(i_Term).Nr_Term = N_TERM Or N_TERM = "0000" Then
                 If Directory.Exists(MAIN.Array_TERM(i_Term).Path) Then
-                    Cancella(MAIN.Array_TERM(i_Term).Path & "command.cmd", "DEL ALARMS.TXT" & vbCrLf)
+                    Accoda_Comandi(MAIN.Array_TERM(i_Term).Path & "command.cmd", "DEL ALARMS.TXT" & vbCrLf)
                 Else
                     messaggio = aLingue(120)
                 End If
@@ -279,7 +279,7 @@ Public Class Support
 
             If MAIN.Array_TERM(i_Term).Nr_Term = N_TERM Or N_TERM = "0000" Then
                 If Directory.Exists(MAIN.Array_TERM(i_Term).Path) Then
-                    Cancella(MAIN.Array_TERM(i_Term).Path & "command.cmd", "DEL REASONS.TXT" & vbCrLf)
+                    Accoda_Comandi(MAIN.Array_TERM(i_Term).Path & "command.cmd", "DEL REASONS.TXT" & vbCrLf)
                 Else
                     messaggio = aLingue(120)
                 End If
@@ -297,7 +297,7 @@ Public Class Support
 
             If MAIN.Array_TERM(i_Term).Nr_Term = N_TERM Or N_TERM = "0000" Then
                 If Directory.Exists(MAIN.Array_TERM(i_Term).Path) Then
-                    Cancella(MAIN.Array_TERM(i_Term).Path & "command.cmd", "CONSIDLE" & vbCrLf & "RECOVER " & DADATA & vbCrLf & "..." & vbCrLf & "OFFLINE" & vbCrLf)
+                    Accoda_Comandi(MAIN.Array_TERM(i_Term).Path & "command.cmd", "CONSIDLE" & vbCrLf & "RECOVER " & DADATA & vbCrLf & "..." & vbCrLf & "OFFLINE" & vbCrLf)
                 Else
                     messaggio = aLingue(120)
                 End If
@@ -315,7 +315,7 @@ Public Class Support
                 If MAIN.Array_TERM(i_Term).Nr_Term = N_TERM Or N_TERM = "0000" Then
                     If Directory.Exists(MAIN.Array_TERM(i_Term).Path) Then
 
-                        Cancella(MAIN.Array_TERM(i_Term).Path & "command.cmd", "DEL NTIMB" & vbCrLf)
+                        Accoda_Comandi(MAIN.Array_TERM(i_Term).Path & "command.cmd", "DEL NTIMB" & vbCrLf)
                     Else
                         messaggio = aLingue(120)
                     End If
@@ -329,7 +329,7 @@ Public Class Support
     ''' The text is appended, so commands queue up behind earlier ones. The file is created if it is
     ''' missing.
     ''' </summary>
-    Public Shared Sub Cancella(ByVal output As String, ByVal Comandi As String)
+    Public Shared Sub Accoda_Comandi(ByVal output As String, ByVal Comandi As String)
         File.AppendAllText(output, Comandi)
     End Sub
     Public Shared Function Ricezione_Tmb(ByVal N_TERM As String, ByVal File_Da_Creare As String) As String
