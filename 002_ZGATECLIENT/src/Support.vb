@@ -7,10 +7,8 @@ Public Class Support
     Public Shared ALLTMB_NAME As String
     Public Shared aLingue As String()
     Public Shared Function WriteINIString(ByVal Sezione As String, ByVal Key As String, ByVal Valore As String, ByVal NomeFileINI As String) As String
-        Dim iLettura As String
         ' The API result is returned as text, and it is nonzero when the write succeeds.
-        iLettura = WritePrivateProfileString(Sezione, Key, Valore, NomeFileINI)
-        Return iLettura
+        Return WritePrivateProfileString(Sezione, Key, Valore, NomeFileINI)
     End Function
 
 
@@ -339,7 +337,6 @@ Public Class Support
         Dim nrectot As Integer
 
         Try
-            Dim NumRec = "-0001"
             For i_Term = 0 To MAIN.Array_TERM.Count - 1
 
                 If MAIN.Array_TERM(i_Term).Nr_Term = N_TERM Or N_TERM = "0000" Then
@@ -370,9 +367,7 @@ Public Class Support
             Next
             ' This is the sum over all matching terminals. If no record file is found, the result
             ' is "00000", not "-0001".
-            NumRec = Strings.Right("00000" & nrectot, 5)
-
-            Return NumRec
+            Return Strings.Right("00000" & nrectot, 5)
         Catch
             MsgBox(Err.Description)
             Return "-0001"
@@ -485,15 +480,12 @@ Public Class Support
     ''' whole section.
     ''' </summary>
     Public Shared Sub DeleteKey(ByVal sSection As String, ByVal sKey As String, ByVal File_Ini As String)
-        Dim sFalse As String
         If Len(Trim(sKey)) <> 0 Then
             ' Delete Key within a section
-            sFalse = vbNullString
-            WritePrivateProfileString(sSection, sKey, sFalse, File_Ini)
+            WritePrivateProfileString(sSection, sKey, vbNullString, File_Ini)
         Else
             ' Delete the entire section
-            sFalse = vbNullString
-            WritePrivateProfileString(sSection, sFalse, vbNullString, File_Ini)
+            WritePrivateProfileString(sSection, vbNullString, vbNullString, File_Ini)
         End If
     End Sub
 
