@@ -1,4 +1,4 @@
-' Jobs 8-9: MAIN's context menu (Elimina Terminale, Timbrature > Ricevi) and the monitoring refresh.
+' MAIN's context menu (Elimina Terminale, Timbrature > Ricevi) and the monitoring refresh.
 Public Class MonitorTest
     Private ReadOnly Dir As String = Sample.Prepare()
     Private ReadOnly Ini As String = Path.Combine(Dir, "Z-GATE.ini")
