@@ -232,10 +232,10 @@ ErrorHandler:
         LoadData(Mid(e.Node.Name, 4), IIf(Microsoft.VisualBasic.Left(e.Node.Name, 3) = "grp", True, False))
     End Sub
 
-    Private Sub cmdCercaT1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCercaT1.Click
+    Private Sub cmdCercaT1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCercaT1.Click
         Seleziona_File(FileT1, txtFileT1, "tmb.dat")
     End Sub
-    Private Sub cmdCercaA1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCercaA1.Click
+    Private Sub cmdCercaA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCercaA1.Click
         Seleziona_File(FileA1, txtFileA1, "alltmb.dat")
     End Sub
 

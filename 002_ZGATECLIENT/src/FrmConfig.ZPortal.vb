@@ -210,7 +210,7 @@ Partial Public Class FrmConfig
 		AggiornaZPVisualizzazione(True, "A")
 	End Sub
 
-	Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegistraGrp.Click
+	Private Sub btnRegistraGrp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegistraGrp.Click
 		' Assumes a tree node is selected; there is no error handling here.
 		Dim Gruppo As String = Array_Gruppi(CInt(Mid(tvwOrg.SelectedNode.Name, 4)))
 		' "P" is neither empty nor "N", which Timer1_Tick treats as registered.
