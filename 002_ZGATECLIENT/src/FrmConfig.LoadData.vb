@@ -309,15 +309,6 @@ Partial Public Class FrmConfig
             txtTRele.Text = GetINIString("ONLINE_RELAY_TIME", "", Array_Gruppi(index), ZGATE_File_INI)
             txtTReleE.Text = GetINIString("ONLINE_RELAY_IN_TIME", "", Array_Gruppi(index), ZGATE_File_INI)
             txtTReleU.Text = GetINIString("ONLINE_RELAY_OUT_TIME", "", Array_Gruppi(index), ZGATE_File_INI)
-            If txtTRele.Text.Trim <> "" And IsNumeric(txtTRele.Text) Then
-                txtTRele.Text = txtTRele.Text
-            End If
-            If txtTReleE.Text.Trim <> "" And IsNumeric(txtTReleE.Text) Then
-                txtTReleE.Text = txtTReleE.Text
-            End If
-            If txtTReleU.Text.Trim <> "" And IsNumeric(txtTReleU.Text) Then
-                txtTReleU.Text = txtTReleU.Text
-            End If
             txtMsgReleOk.Text = GetINIString("ONLINE_MSG_OK", "", Array_Gruppi(index), ZGATE_File_INI)
             txtMsgReleKo.Text = GetINIString("ONLINE_MSG_KO", "", Array_Gruppi(index), ZGATE_File_INI)
             cmbGruppo.SelectedIndex = GetIndex2(Array_Gruppi(index), Array_Gruppi)
@@ -601,15 +592,6 @@ Partial Public Class FrmConfig
             txtTRele.Text = RicercaParametriINI_Singolo(mac, "ONLINE_RELAY_TIME", ZGATE_File_INI)
             txtTReleE.Text = RicercaParametriINI_Singolo(mac, "ONLINE_RELAY_IN_TIME", ZGATE_File_INI)
             txtTReleU.Text = RicercaParametriINI_Singolo(mac, "ONLINE_RELAY_OUT_TIME", ZGATE_File_INI)
-            If txtTRele.Text.Trim <> "" And IsNumeric(txtTRele.Text) Then
-                txtTRele.Text = txtTRele.Text
-            End If
-            If txtTReleE.Text.Trim <> "" And IsNumeric(txtTReleE.Text) Then
-                txtTReleE.Text = txtTReleE.Text
-            End If
-            If txtTReleU.Text.Trim <> "" And IsNumeric(txtTReleU.Text) Then
-                txtTReleU.Text = txtTReleU.Text
-            End If
             txtMsgReleOk.Text = RicercaParametriINI_Singolo(mac, "ONLINE_MSG_OK", ZGATE_File_INI)
             txtMsgReleKo.Text = RicercaParametriINI_Singolo(mac, "ONLINE_MSG_KO", ZGATE_File_INI)
 
