@@ -261,7 +261,7 @@ ErrorHandler:
             num += 1
         End While
         ' The node key uses Array_Gruppi.Count, so the group list must already be loaded.
-        Dim nd As TreeNode = tvwOrg.Nodes(0).Nodes.Add("grp" & Array_Gruppi.Count.ToString, "GROUP_" & num.ToString)
+        tvwOrg.Nodes(0).Nodes.Add("grp" & Array_Gruppi.Count.ToString, "GROUP_" & num.ToString)
         WriteINIString("GROUP_" & num.ToString, "GROUP_PATH", GetINIString("OUTPUT_PATH", "", "GLOBAL", ZGATE_File_INI) & "GROUP_" & num.ToString & "\", ZGATE_File_INI)
         WriteINIString("GROUP_" & num.ToString, "OUTPUT_PATH", GetINIString("OUTPUT_PATH", "", "GLOBAL", ZGATE_File_INI), ZGATE_File_INI)
         WriteINIString("GROUP_" & num.ToString, "Z-PORTAL_ENABLED", "N", ZGATE_File_INI)
