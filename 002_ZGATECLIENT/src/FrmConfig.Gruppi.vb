@@ -177,7 +177,7 @@ Partial Public Class FrmConfig
             OutList(tvwOrg, "grp" & Array.IndexOf(Array_Gruppi, UCase(e.Label)), Array_Gruppi)
             ' Mid(..., 4) drops the three-letter prefix, so "grp2" loads item "2" as a group and
             ' "ter5" loads item "5" as a terminal.
-            LoadData(Mid(tvwOrg.SelectedNode.Name, 4), IIf(Microsoft.VisualBasic.Left(tvwOrg.SelectedNode.Name, 3) = "grp", True, False))
+            LoadData(Mid(tvwOrg.SelectedNode.Name, 4), Microsoft.VisualBasic.Left(tvwOrg.SelectedNode.Name, 3) = "grp")
 
             ' Editing is turned back off; only the rename menu enables it.
             tvwOrg.LabelEdit = False
@@ -215,7 +215,7 @@ Partial Public Class FrmConfig
                     Directory.CreateDirectory(GetINIString("OUTPUT_PATH", "", "GLOBAL", ZGATE_File_INI) & UCase(e.Label) & "\")
                 End If
             End If
-            LoadData(Mid(tvwOrg.SelectedNode.Name, 4), IIf(Microsoft.VisualBasic.Left(tvwOrg.SelectedNode.Name, 3) = "grp", True, False))
+            LoadData(Mid(tvwOrg.SelectedNode.Name, 4), Microsoft.VisualBasic.Left(tvwOrg.SelectedNode.Name, 3) = "grp")
         End With
         Exit Sub
 ' Cancelling keeps the old node text, but INI writes and folder changes made before the error are
@@ -229,7 +229,7 @@ ErrorHandler:
         ' Any click, right-click included, selects the node, so Save, Rename and Delete act on
         ' the node whose data is shown.
         tvwOrg.SelectedNode = e.Node
-        LoadData(Mid(e.Node.Name, 4), IIf(Microsoft.VisualBasic.Left(e.Node.Name, 3) = "grp", True, False))
+        LoadData(Mid(e.Node.Name, 4), Microsoft.VisualBasic.Left(e.Node.Name, 3) = "grp")
     End Sub
 
     Private Sub cmdCercaT1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCercaT1.Click
@@ -298,7 +298,7 @@ ErrorHandler:
             Carica_Formati2(cmbGruppo, Array_Gruppi)
         End If
 
-        LoadData(Mid(tvwOrg.SelectedNode.Name, 4), IIf(Microsoft.VisualBasic.Left(tvwOrg.SelectedNode.Name, 3) = "grp", True, False))
+        LoadData(Mid(tvwOrg.SelectedNode.Name, 4), Microsoft.VisualBasic.Left(tvwOrg.SelectedNode.Name, 3) = "grp")
     End Sub
 
     ''' <summary>
@@ -384,7 +384,7 @@ ErrorHandler:
                             ' Reselects a node from the constructor index: 0 gives "grp0", and 3
                             ' gives "ter2".
                             OutList(tvwOrg, IIf(External_Index = 0, "grp0", "ter" & (External_Index - 1).ToString), Array_Gruppi)
-                            LoadData(Mid(tvwOrg.SelectedNode.Name, 4), IIf(Microsoft.VisualBasic.Left(tvwOrg.SelectedNode.Name, 3) = "grp", True, False))
+                            LoadData(Mid(tvwOrg.SelectedNode.Name, 4), Microsoft.VisualBasic.Left(tvwOrg.SelectedNode.Name, 3) = "grp")
                         End If
                     End If
                 Catch ex As Exception

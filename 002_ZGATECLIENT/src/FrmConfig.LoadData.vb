@@ -55,16 +55,16 @@ Partial Public Class FrmConfig
             ' portal enabled, and "N" or a missing key count as disabled. "W" also turns on the
             ' portal data option, "A" turns on GAW mode and "T" turns on the database write. Any
             ' other value leaves all of these unchecked.
-            chkAbilZPORTAL.Checked = CBool(IIf(GetINIString("Z-PORTAL_ENABLED", "", Array_Gruppi(index), ZGATE_File_INI) = "Y" Or GetINIString("Z-PORTAL_ENABLED", "", Array_Gruppi(index), ZGATE_File_INI) = "W", True, False))
-            chkDisZportal.Checked = CBool(IIf(GetINIString("Z-PORTAL_ENABLED", "", Array_Gruppi(index), ZGATE_File_INI) = "N" Or GetINIString("Z-PORTAL_ENABLED", "", Array_Gruppi(index), ZGATE_File_INI) = "", True, False))
-            ChkDatiPortal.Checked = CBool(IIf(GetINIString("Z-PORTAL_ENABLED", "", Array_Gruppi(index), ZGATE_File_INI) = "W", True, False))
-            chkZPAbilGAW.Checked = CBool(IIf(GetINIString("Z-PORTAL_ENABLED", "", Array_Gruppi(index), ZGATE_File_INI) = "A", True, False))
+            chkAbilZPORTAL.Checked = GetINIString("Z-PORTAL_ENABLED", "", Array_Gruppi(index), ZGATE_File_INI) = "Y" Or GetINIString("Z-PORTAL_ENABLED", "", Array_Gruppi(index), ZGATE_File_INI) = "W"
+            chkDisZportal.Checked = GetINIString("Z-PORTAL_ENABLED", "", Array_Gruppi(index), ZGATE_File_INI) = "N" Or GetINIString("Z-PORTAL_ENABLED", "", Array_Gruppi(index), ZGATE_File_INI) = ""
+            ChkDatiPortal.Checked = GetINIString("Z-PORTAL_ENABLED", "", Array_Gruppi(index), ZGATE_File_INI) = "W"
+            chkZPAbilGAW.Checked = GetINIString("Z-PORTAL_ENABLED", "", Array_Gruppi(index), ZGATE_File_INI) = "A"
             ' In GAW mode the relay panel opens. The GAW URL box is shown only when NO_GAW_URL is
             ' "Y", but the stored URL is loaded either way, so the text is kept while the box is
             ' hidden.
             If chkZPAbilGAW.Checked Then
                 pnlRele.Enabled = True
-                chkNOURLGAW.Checked = CBool(IIf(GetINIString("NO_GAW_URL", "", Array_Gruppi(index), ZGATE_File_INI) = "Y", True, False))
+                chkNOURLGAW.Checked = GetINIString("NO_GAW_URL", "", Array_Gruppi(index), ZGATE_File_INI) = "Y"
                 If chkNOURLGAW.Checked Then
                     txtGawURL.Text = GetINIString("Z-PORTAL_GAW_URL", "", Array_Gruppi(index), ZGATE_File_INI)
                     txtGawURL.Visible = True
@@ -82,7 +82,7 @@ Partial Public Class FrmConfig
                 txtGawURL.Visible = False
                 lblGAWURL.Visible = False
             End If
-            chkzpRicAna.Checked = CBool(IIf(GetINIString("Z-PORTAL_RIC_ANAG", "", Array_Gruppi(index), ZGATE_File_INI) = "Y", True, False))
+            chkzpRicAna.Checked = GetINIString("Z-PORTAL_RIC_ANAG", "", Array_Gruppi(index), ZGATE_File_INI) = "Y"
             ' The retrieval time is read only when Z-PORTAL_RIC_ANAG is "Y"; otherwise the box is
             ' emptied.
             If chkzpRicAna.Checked = True Then
@@ -104,7 +104,7 @@ Partial Public Class FrmConfig
                 ChkDatiPortal.Enabled = True
             End If
             chkZPScriviDB.Enabled = True
-            chkZPScriviDB.Checked = CBool(IIf(GetINIString("Z-PORTAL_ENABLED", "", Array_Gruppi(index), ZGATE_File_INI) = "T", True, False))
+            chkZPScriviDB.Checked = GetINIString("Z-PORTAL_ENABLED", "", Array_Gruppi(index), ZGATE_File_INI) = "T"
             ' A group counts as unregistered when Z-PORTAL_REGISTERED is empty or "N". Only then
             ' can it be registered, and only then do the file name, plant and format that identify
             ' it stay editable. The format is locked in GAW mode whatever the registration state.
@@ -239,7 +239,7 @@ Partial Public Class FrmConfig
             ' Proxy fields are loaded only when Z-PORTAL_PROXY_ENABLED is "Y"; otherwise they keep
             ' their previous text. The proxy password has no plain-text key and always goes
             ' through Tw_DeCode.
-            chkProxy.Checked = CBool(IIf(RicercaParametriINI(Array_Gruppi(index), "Z-PORTAL_PROXY_ENABLED", "", ZGATE_File_INI) = "Y", True, False))
+            chkProxy.Checked = RicercaParametriINI(Array_Gruppi(index), "Z-PORTAL_PROXY_ENABLED", "", ZGATE_File_INI) = "Y"
             grpproxy.Enabled = chkProxy.Checked
             If chkProxy.Checked Then
                 txtprxserver.Text = RicercaParametriINI(Array_Gruppi(index), "Z-PORTAL_PROXY_SERVER", "", ZGATE_File_INI)
