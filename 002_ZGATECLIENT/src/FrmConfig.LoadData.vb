@@ -171,7 +171,7 @@ Partial Public Class FrmConfig
             ' other modes the empty name is looked up as it is.
             If chkZPAbilGAW.Checked Then
                 If RicercaParametriINI(Array_Gruppi(index), "FMT_OUTPUT_TMB_PORTAL", "", ZGATE_File_INI) = "" Then
-                    cmbZPFormato.SelectedIndex = GetIndex(Trim("ACCESSI"), Elenco_Formati)
+                    cmbZPFormato.SelectedIndex = GetIndex("ACCESSI", Elenco_Formati)
                 Else
                     cmbZPFormato.SelectedIndex = GetIndex(Trim(RicercaParametriINI(Array_Gruppi(index), "FMT_OUTPUT_TMB_PORTAL", "", ZGATE_File_INI)), Elenco_Formati)
                 End If

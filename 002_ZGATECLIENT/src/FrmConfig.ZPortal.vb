@@ -82,7 +82,7 @@ Partial Public Class FrmConfig
 					If Trim(Microsoft.VisualBasic.Left(Elenco_Formati(i), 10)) = "Z-PORTAL" Then cmbZPFormato.SelectedIndex = i
 				Next
 			Else
-				cmbZPFormato.SelectedIndex = GetIndex(Trim("ACCESSI"), Elenco_Formati)
+				cmbZPFormato.SelectedIndex = GetIndex("ACCESSI", Elenco_Formati)
 			End If
 		End If
 
