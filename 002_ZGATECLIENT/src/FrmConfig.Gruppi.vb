@@ -50,7 +50,7 @@ Partial Public Class FrmConfig
         Dim existname As Boolean
         Dim k As Integer
         Dim FilePrinc As FileStream
-        Dim TB2 As String
+        Dim Valore As String
         Dim righe() As String
         Dim numrighe As Integer
         Dim j As Integer
@@ -142,11 +142,11 @@ Partial Public Class FrmConfig
                                 WriteINIString(UCase(e.Label), values(0), values(1), ZGATE_File_INI)
                             Else
                                 If values.Count > 2 Then
-                                    TB2 = ""
+                                    Valore = ""
                                     For j = 1 To values.Count - 1
-                                        TB2 = TB2 & IIf(j > 1, "=", "") & values(j)
+                                        Valore = Valore & IIf(j > 1, "=", "") & values(j)
                                     Next
-                                    WriteINIString(UCase(e.Label), values(0), TB2, ZGATE_File_INI)
+                                    WriteINIString(UCase(e.Label), values(0), Valore, ZGATE_File_INI)
                                 End If
                             End If
                         End If
@@ -182,25 +182,25 @@ Partial Public Class FrmConfig
             ' Editing is turned back off; only the rename menu enables it.
             tvwOrg.LabelEdit = False
 
-            Dim smber As String
-            Dim smberold As String
+            Dim PathNuovo As String
+            Dim PathVecchio As String
             ' New and old group folders share the new section's OUTPUT_PATH. For example, with
             ' "D:\out\", renaming GROUP_1 to SEDE gives "D:\out\SEDE\" and "D:\out\GROUP_1\".
-            smber = RicercaParametriINI(UCase(e.Label), "OUTPUT_PATH", UCase(e.Label), ZGATE_File_INI) & UCase(e.Label) & "\"
-            smberold = RicercaParametriINI(UCase(e.Label), "OUTPUT_PATH", UCase(e.Label), ZGATE_File_INI) & e.Node.Text & "\"
+            PathNuovo = RicercaParametriINI(UCase(e.Label), "OUTPUT_PATH", UCase(e.Label), ZGATE_File_INI) & UCase(e.Label) & "\"
+            PathVecchio = RicercaParametriINI(UCase(e.Label), "OUTPUT_PATH", UCase(e.Label), ZGATE_File_INI) & e.Node.Text & "\"
 
             WriteINIString(UCase(e.Label), "OUTPUT_PATH", RicercaParametriINI(UCase(e.Label), "OUTPUT_PATH", UCase(e.Label), ZGATE_File_INI), ZGATE_File_INI)
             ' GROUP_PATH is recomputed so it follows the new name.
             WriteINIString(UCase(e.Label), "GROUP_PATH", RicercaParametriINI(UCase(e.Label), "OUTPUT_PATH", UCase(e.Label), ZGATE_File_INI) & UCase(e.Label) & "\", ZGATE_File_INI)
             ' If the user agrees and the new folder already exists, the old folder is deleted with
             ' its contents rather than merged. Otherwise the old folder is renamed.
-            If Not smber = smberold Then
-                If Directory.Exists(smberold) Then
+            If Not PathNuovo = PathVecchio Then
+                If Directory.Exists(PathVecchio) Then
                     If MsgBox(aLingue(126), MsgBoxStyle.YesNo) = vbYes Then
-                        If Directory.Exists(smber) Then
-                            Directory.Delete(smberold, True)
+                        If Directory.Exists(PathNuovo) Then
+                            Directory.Delete(PathVecchio, True)
                         Else
-                            Directory.Move(smberold, smber)
+                            Directory.Move(PathVecchio, PathNuovo)
                         End If
                     Else
                         ' On refusal the old folder stays, and an empty folder is created under
