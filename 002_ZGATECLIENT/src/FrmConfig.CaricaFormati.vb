@@ -18,14 +18,14 @@ Partial Public Class FrmConfig
         Next
 
     End Sub
-    Private Sub Carica_Formati2(ByVal x As ComboBox, ByVal elenco_formati() As String)
+    Private Sub Carica_Combo_Gruppi(ByVal x As ComboBox, ByVal elenco_gruppi() As String)
 
         Dim cont As Integer
 
         x.Items.Clear()
 
-        For cont = 0 To elenco_formati.Count - 1
-            x.Items.Add(Trim(elenco_formati(cont)))
+        For cont = 0 To elenco_gruppi.Count - 1
+            x.Items.Add(Trim(elenco_gruppi(cont)))
         Next
 
     End Sub

@@ -82,12 +82,12 @@ Partial Public Class FrmConfig
     ''' Same as GetIndex, but the whole trimmed entry must equal the trimmed search text, with no
     ''' 10-character cut.
     ''' </summary>
-    Private Function GetIndex2(ByVal TestoFormato As String, ByVal ArrayTocheck() As String) As Integer
+    Private Function GetIndexGruppo(ByVal NomeGruppo As String, ByVal ArrayTocheck() As String) As Integer
         Dim ritorno As Integer = -1
 
         If Not ArrayTocheck Is Nothing Then
             For ii As Integer = 0 To ArrayTocheck.Count - 1
-                If Trim(ArrayTocheck(ii)) = Trim(TestoFormato) Then
+                If Trim(ArrayTocheck(ii)) = Trim(NomeGruppo) Then
                     ritorno = ii
                     Exit For
                 End If

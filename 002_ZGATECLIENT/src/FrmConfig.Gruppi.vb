@@ -162,7 +162,7 @@ Partial Public Class FrmConfig
             Carica_Gruppi()
             If Not Array_Gruppi Is Nothing Then
                 cmbGruppo.Items.Clear()
-                Carica_Formati2(cmbGruppo, Array_Gruppi)
+                Carica_Combo_Gruppi(cmbGruppo, Array_Gruppi)
             End If
             ' Terminals are moved to the renamed group by rewriting GROUP in their own section and
             ' in Array_TERM. The match against the old name is case-sensitive.
@@ -295,7 +295,7 @@ ErrorHandler:
         Carica_Gruppi()
         If Not Array_Gruppi Is Nothing Then
             cmbGruppo.Items.Clear()
-            Carica_Formati2(cmbGruppo, Array_Gruppi)
+            Carica_Combo_Gruppi(cmbGruppo, Array_Gruppi)
         End If
 
         LoadData(Mid(tvwOrg.SelectedNode.Name, 4), Microsoft.VisualBasic.Left(tvwOrg.SelectedNode.Name, 3) = "grp")
@@ -378,7 +378,7 @@ ErrorHandler:
                         Carica_Gruppi()
                         If Not Array_Gruppi Is Nothing Then
                             cmbGruppo.Items.Clear()
-                            Carica_Formati2(cmbGruppo, Array_Gruppi)
+                            Carica_Combo_Gruppi(cmbGruppo, Array_Gruppi)
                         End If
                         If Not (Array_TERM Is Nothing) Or Not Array_Gruppi Is Nothing Then
                             ' Reselects a node from the constructor index: 0 gives "grp0", and 3

@@ -311,7 +311,7 @@ Partial Public Class FrmConfig
             txtTReleU.Text = GetINIString("ONLINE_RELAY_OUT_TIME", "", Array_Gruppi(index), ZGATE_File_INI)
             txtMsgReleOk.Text = GetINIString("ONLINE_MSG_OK", "", Array_Gruppi(index), ZGATE_File_INI)
             txtMsgReleKo.Text = GetINIString("ONLINE_MSG_KO", "", Array_Gruppi(index), ZGATE_File_INI)
-            cmbGruppo.SelectedIndex = GetIndex2(Array_Gruppi(index), Array_Gruppi)
+            cmbGruppo.SelectedIndex = GetIndexGruppo(Array_Gruppi(index), Array_Gruppi)
 
             ' A group has no terminal identity, so name, number, folder, IP and MAC are emptied
             ' and locked, and the terminal type choice is hidden.
@@ -670,7 +670,7 @@ Partial Public Class FrmConfig
             End If
             txtIntOFFLINE.Text = RicercaParametriINI_Singolo(mac, "OFFLINE_CHECK_INTERVAL", ZGATE_File_INI)
 
-            cmbGruppo.SelectedIndex = GetIndex2(Grp, Array_Gruppi)
+            cmbGruppo.SelectedIndex = GetIndexGruppo(Grp, Array_Gruppi)
             ' The panel of inherited values starts hidden and is shown as soon as one of the
             ' checked terminal fields is empty. Next to such a field goes the value read with the
             ' terminal's group passed as third argument. Each caption is rewritten only when its

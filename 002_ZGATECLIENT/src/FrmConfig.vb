@@ -221,7 +221,7 @@ Partial Public Class FrmConfig
         ' Groups are loaded into cmbGruppo only when the group array exists. Otherwise the combo
         ' keeps its designer items.
         If Not Array_Gruppi Is Nothing Then
-            Carica_Formati2(cmbGruppo, Array_Gruppi)
+            Carica_Combo_Gruppi(cmbGruppo, Array_Gruppi)
         End If
 
         ' Each of the five output formats gets its own field and operator combos with identical
