@@ -61,13 +61,13 @@ Partial Public Class FrmConfig
     ''' Returns the position of the first drop-down item whose trimmed text equals the trimmed
     ''' search text, or -1 when the combo is Nothing or no item matches.
     ''' </summary>
-    Private Function GetIndexCMB(ByVal TestoFormato As String, ByRef ArrayTocheck As ComboBox) As Integer
+    Private Function GetIndexCMB(ByVal Testo As String, ByRef ComboTocheck As ComboBox) As Integer
         Dim ritorno As Integer = -1
 
-        If Not ArrayTocheck Is Nothing Then
-            For ii As Integer = 0 To ArrayTocheck.Items.Count - 1
+        If Not ComboTocheck Is Nothing Then
+            For ii As Integer = 0 To ComboTocheck.Items.Count - 1
                 ' Each item is converted with CStr, so every item must convert to a String.
-                If Trim(CStr(ArrayTocheck.Items(ii))) = Trim(TestoFormato) Then
+                If Trim(CStr(ComboTocheck.Items(ii))) = Trim(Testo) Then
                     ritorno = ii
                     Exit For
                 End If
