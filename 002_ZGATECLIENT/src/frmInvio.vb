@@ -142,7 +142,7 @@ Public Class frmInvio
     ''' folder must be writable: if the file cannot be written, the error is shown and nothing is
     ''' sent. If the send call throws, the delete is skipped and the temporary file stays.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdInvia.Click
+    Private Sub cmdInvia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdInvia.Click
         Dim res As String = "-0001"
         Dim cCodTerminale As String
         ' Index 0 is the all-terminals entry and maps to "0000". Otherwise the code is the text
@@ -195,7 +195,7 @@ Public Class frmInvio
         Mostra_Panel(True)
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalva.Click
+    Private Sub btnSalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalva.Click
         If txtCodG.Text = "" Or txtDescG.Text = "" Then
             MsgBox(aLingue(118))
         Else
