@@ -235,18 +235,18 @@ Public Class frmInvio
     ''' A row must therefore be selected and must have at least as many subitems as there are
     ''' elements.
     ''' </summary>
-    Private Sub Aggiungi_Elementi_ListView(ByVal Intestazioni() As String)
+    Private Sub Aggiungi_Elementi_ListView(ByVal Elementi() As String)
         If b_insert Then
-            Dim nuovoItem As New ListViewItem(Intestazioni(0))
-            nuovoItem.Tag = Intestazioni(0)
+            Dim nuovoItem As New ListViewItem(Elementi(0))
+            nuovoItem.Tag = Elementi(0)
             lstItems.Items.Add(nuovoItem)
             Dim index As Integer = nuovoItem.Index
-            For i As Integer = 1 To Intestazioni.Count - 1
-                lstItems.Items(index).SubItems.Add(Intestazioni(i))
+            For i As Integer = 1 To Elementi.Count - 1
+                lstItems.Items(index).SubItems.Add(Elementi(i))
             Next
         Else
-            For i As Integer = 0 To Intestazioni.Count - 1
-                lstItems.SelectedItems.Item(0).SubItems(i).Text = Intestazioni(i)
+            For i As Integer = 0 To Elementi.Count - 1
+                lstItems.SelectedItems.Item(0).SubItems(i).Text = Elementi(i)
             Next
         End If
         If lstItems.Items.Count > 0 Then
