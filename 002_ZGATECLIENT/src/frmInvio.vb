@@ -274,7 +274,7 @@ Public Class frmInvio
                 Else
                     ' The code is left-padded to four characters. For "12 - Name", "0000" & "12"
                     ' gives "000012", whose last four characters are "0012".
-                    Elementi(2) = Strings.Right(New String("0000" & Trim(Strings.Left(cmbTerminale.SelectedItem, InStr(cmbTerminale.SelectedItem, "-") - 1))), 4)
+                    Elementi(2) = Strings.Right("0000" & Trim(Strings.Left(cmbTerminale.SelectedItem, InStr(cmbTerminale.SelectedItem, "-") - 1)), 4)
                 End If
 
                 Aggiungi_Elementi_ListView(Elementi)
@@ -963,7 +963,7 @@ Public Class frmInvio
             Else
                 ' The code is padded to four characters here and compared with Nr_Term untrimmed.
                 ' Only a terminal stored with a four-character Nr_Term is found.
-                cCodTerminale = Strings.Right(New String("0000" & Trim(Strings.Left(cmbTerminali.SelectedItem, InStr(cmbTerminali.SelectedItem, "-") - 1))), 4)
+                cCodTerminale = Strings.Right("0000" & Trim(Strings.Left(cmbTerminali.SelectedItem, InStr(cmbTerminali.SelectedItem, "-") - 1)), 4)
             End If
             If cCodTerminale = "0000" Then
                 path = GetINIString("SHARED_PATH", "", "GLOBAL", ZGATE_File_INI)
