@@ -655,7 +655,6 @@ Public Class frmInvio
                         If k >= 5 Then
                             Aggiungi_Elementi_ListView(aRecords)
                         End If
-                    Else
                     End If
                 End If
             Next
