@@ -54,19 +54,15 @@ Public Class frmInvioGRP
 
     Private Sub cmdInvia_Click(sender As System.Object, e As System.EventArgs) Handles cmdInvia.Click
         Dim cont As Integer
-        Dim LaScelta As MsgBoxResult
-        Dim strCaption As String
         Dim performAll As Boolean = True
-        Dim tmp As Boolean = True
 
         ' Each group flips on its own, so paused groups resume and active ones are asked to pause.
         If cmbTerminali.SelectedIndex = 0 Then
 
             'STOP/AVVIA PORTALE A TUTTI
             For cont = 0 To Array_Gruppi.Count - 1
-                tmp = Stop_Avvia_Portal(Array_Gruppi(cont))
                 ' A failure does not stop the loop, so the remaining groups are still toggled.
-                If Not tmp Then performAll = False
+                If Not Stop_Avvia_Portal(Array_Gruppi(cont)) Then performAll = False
             Next
 
         Else
@@ -77,8 +73,7 @@ Public Class frmInvioGRP
 
         ' This shows only if no group raised an error. A declined pause still counts as success.
         If performAll Then
-            strCaption = aLingue(123)
-            LaScelta = MsgBox(strCaption)
+            MsgBox(aLingue(123))
         End If
 
         ' Redraws the icons so they match the marker files after the change.
@@ -92,7 +87,6 @@ Public Class frmInvioGRP
     ''' </summary>
     Private Function Stop_Avvia_Portal(ByVal nome_grp) As Boolean
         Dim path_stop_portal As String
-        Dim LaScelta As MsgBoxResult
 
         Try
             path_stop_portal = GetINIString("GROUP_PATH", "", nome_grp, ZGATE_File_INI) & "LOG\ManualStopPortal.txt"
@@ -100,8 +94,7 @@ Public Class frmInvioGRP
             If File.Exists(path_stop_portal) Then
                 File.Delete(path_stop_portal)
             Else
-                LaScelta = MsgBox("Stoppare l'invio di timbrature al portale per il gruppo " & nome_grp & " ?" & vbCrLf & "Confermando questa operazione non si riceveranno più timbrature fino alla riattivazione", MsgBoxStyle.YesNo, "ATTENZIONE")
-                If LaScelta = MsgBoxResult.Yes Then
+                If MsgBox("Stoppare l'invio di timbrature al portale per il gruppo " & nome_grp & " ?" & vbCrLf & "Confermando questa operazione non si riceveranno più timbrature fino alla riattivazione", MsgBoxStyle.YesNo, "ATTENZIONE") = MsgBoxResult.Yes Then
                     ' Only the file's existence matters, not its contents.
                     File.WriteAllText(path_stop_portal, " ")
                 End If
