@@ -27,7 +27,7 @@ Partial Class frmInvioGRP
         Me.cmdInvia = New System.Windows.Forms.Button()
         Me.cmdAnnulla = New System.Windows.Forms.Button()
         Me.lblSelTerm = New System.Windows.Forms.Label()
-        Me.cmbTerminali = New System.Windows.Forms.ComboBox()
+        Me.cmbGruppi = New System.Windows.Forms.ComboBox()
         Me.tvwGRP = New System.Windows.Forms.TreeView()
         Me.ImageList2 = New System.Windows.Forms.ImageList(Me.components)
         Me.SuspendLayout()
@@ -59,14 +59,14 @@ Partial Class frmInvioGRP
         Me.lblSelTerm.Text = "Selezionare il Gruppo:"
         Me.lblSelTerm.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
-        'cmbTerminali
+        'cmbGruppi
         '
-        Me.cmbTerminali.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbTerminali.FormattingEnabled = True
-        Me.cmbTerminali.Location = New System.Drawing.Point(128, 45)
-        Me.cmbTerminali.Name = "cmbTerminali"
-        Me.cmbTerminali.Size = New System.Drawing.Size(188, 21)
-        Me.cmbTerminali.TabIndex = 13
+        Me.cmbGruppi.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbGruppi.FormattingEnabled = True
+        Me.cmbGruppi.Location = New System.Drawing.Point(128, 45)
+        Me.cmbGruppi.Name = "cmbGruppi"
+        Me.cmbGruppi.Size = New System.Drawing.Size(188, 21)
+        Me.cmbGruppi.TabIndex = 13
         '
         'tvwGRP
         '
@@ -97,7 +97,7 @@ Partial Class frmInvioGRP
         Me.Controls.Add(Me.cmdInvia)
         Me.Controls.Add(Me.cmdAnnulla)
         Me.Controls.Add(Me.lblSelTerm)
-        Me.Controls.Add(Me.cmbTerminali)
+        Me.Controls.Add(Me.cmbGruppi)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "frmInvioGRP"
         Me.ShowIcon = False
@@ -109,7 +109,7 @@ Partial Class frmInvioGRP
     Friend WithEvents cmdInvia As System.Windows.Forms.Button
     Friend WithEvents cmdAnnulla As System.Windows.Forms.Button
     Friend WithEvents lblSelTerm As System.Windows.Forms.Label
-    Friend WithEvents cmbTerminali As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbGruppi As System.Windows.Forms.ComboBox
     Friend WithEvents tvwGRP As System.Windows.Forms.TreeView
     Friend WithEvents ImageList2 As System.Windows.Forms.ImageList
 End Class

@@ -13,16 +13,16 @@ Public Class frmInvioGRP
 
 
         'Popolamento TENDINA Gruppi
-        cmbTerminali.Items.Clear()
+        cmbGruppi.Items.Clear()
         ' Position 0 stands for all groups, and cmdInvia_Click relies on that position.
-        cmbTerminali.Items.Add(aLingue(94))
+        cmbGruppi.Items.Add(aLingue(94))
         For cont = 0 To Array_Gruppi.Count - 1
-            cmbTerminali.Items.Add(Array_Gruppi(cont))
+            cmbGruppi.Items.Add(Array_Gruppi(cont))
         Next
 
         RefreshView()
 
-        cmbTerminali.SelectedIndex = 0
+        cmbGruppi.SelectedIndex = 0
     End Sub
 
     Private Sub cmdAnnulla_Click(sender As System.Object, e As System.EventArgs) Handles cmdAnnulla.Click
@@ -57,7 +57,7 @@ Public Class frmInvioGRP
         Dim performAll As Boolean = True
 
         ' Each group flips on its own, so paused groups resume and active ones are asked to pause.
-        If cmbTerminali.SelectedIndex = 0 Then
+        If cmbGruppi.SelectedIndex = 0 Then
 
             'STOP/AVVIA PORTALE A TUTTI
             For cont = 0 To Array_Gruppi.Count - 1
@@ -67,7 +67,7 @@ Public Class frmInvioGRP
 
         Else
 
-            performAll = Stop_Avvia_Portal(cmbTerminali.Text)
+            performAll = Stop_Avvia_Portal(cmbGruppi.Text)
 
         End If
 
@@ -109,6 +109,6 @@ Public Class frmInvioGRP
 
     Private Sub tvwGRP_AfterSelect(sender As System.Object, e As System.Windows.Forms.TreeViewEventArgs) Handles tvwGRP.AfterSelect
         ' Copies the clicked group into the combo so Send acts on it.
-        cmbTerminali.Text = e.Node.Text
+        cmbGruppi.Text = e.Node.Text
     End Sub
 End Class
