@@ -233,29 +233,19 @@ Public Class frmConversione
     Dim Load_RES As Boolean = False
     Dim Maschera As String
     Dim Contatore As Integer
-    Dim Verso_u As String
-    Dim verso_term As String
-    Dim Inizio_Proc_maschera As Boolean
     Dim indice_maschera As Integer
-    Dim Val_temp As String
     Dim Val_in As Integer
     Dim simbolo As String
-    Dim StIndex As Integer
-    Dim Lenght_Maschera As Integer
-    Dim JumpupBool As Boolean
-    Dim SimboloJmp As String
 
     'Estraggo formato data dal file format.dat'
 
     InputFormat = Nothing
-    Inizio_Proc_maschera = False
     If File.Exists(System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\" & "format.dat") Then
       For Contatore = 0 To xFile.Count - 1
         ' A line matches only if the text before its first space (the whole line if it has none)
         ' equals the combo text, which is its first 10 characters trimmed. A name longer than 10
         ' characters or with an embedded space never matches.
         If Microsoft.VisualBasic.Strings.Left(xFile(Contatore), (xFile(Contatore) & " ").IndexOf(" ")) = format_name Then
-          Inizio_Proc_maschera = True
           Maschera = Microsoft.VisualBasic.Strings.Mid(xFile(Contatore), 43, 65)
           InputFormat.verso_e = Trim(Mid(xFile(Contatore), 108, 3))
           InputFormat.verso_u = Trim(Mid(xFile(Contatore), 112, 3))
@@ -461,7 +451,6 @@ Public Class frmConversione
   Private Function Get_RAW_TMB_LINE(ByVal line As String) As String
     Dim RAW_TMB_LINE As String
     Dim tmp_val As String
-    Dim JumpupBool As Boolean
 
     ' These are cleared on every call so a value from the previous line is never reused. With a
     ' forced terminal, Terminal_nr stays empty.
@@ -618,27 +607,10 @@ Public Class frmConversione
     Dim selected_format As String = cb_format_export.Text
     Dim val_out As String
     Dim MyArray() As String
-    Dim Inizio_Proc_maschera As Boolean
-    Dim matched As Boolean
     Dim indice_maschera As Integer
-    Dim Maschera As String
-    Dim ArrayMaschera() As String
-    Dim Val_in As Integer
-    Dim Val_temp As String
     Dim Lunghezza As Double
-    Dim TroovaInfo As Boolean
     Dim simbolo As String
-    Dim StIndex As Integer
-    Dim Lenght_Maschera As Integer
-    Dim JumpupBool As Boolean
-    Dim SimboloJmp As String
-    Dim ForceTerminal As String
-    Dim ForceIdTerm As String
-    Dim Str_padding As String
-    Dim forcezeroTerm As Boolean
     Dim index As Integer
-    Dim tmp As Integer
-    Dim Verso_stringa As String
 
 
 
@@ -655,9 +627,6 @@ Public Class frmConversione
           Exit For
         End If
       Next
-
-
-      Contatore = 0
 
 
       If ConvertedTMB <> "" Then
@@ -712,7 +681,6 @@ Public Class frmConversione
           Dim Percent As Boolean = False
           Dim tArrayMask() As Char = ConvertedTMB.ToCharArray()
           Dim Lung As String = ""
-          Inizio_Proc_maschera = False
           Dim forzaSegno As Boolean = False
           'Selezionato formato esegui : 
           For indice_maschera = 0 To tArrayMask.Count - 1
@@ -1012,12 +980,9 @@ Public Class frmConversione
         '
         If GetINIString("FORMAT", "", selected_format, System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\tformat.dat") <> "" Then
           'Selezionato formato esegui : 
-          Contatore = 0
-          val_out = ""
           Dim FORMAT As String
           Dim IN_LETTO As String
           Dim OUT_LETTO As String
-          Dim cod_term As Integer
 
           ' In tformat.dat the layout is a template. Each placeholder letter is overwritten from
           ' its first to its last occurrence.
