@@ -15,8 +15,8 @@ Public Class frmConversione
     Dim Badge_l As Double
     Dim Causale As Integer
     Dim Causale_l As Double
-    Dim girono As Integer
-    Dim girono_l As Double
+    Dim giorno As Integer
+    Dim giorno_l As Double
     Dim mese As Integer
     Dim mese_l As Double
     Dim anno As Integer
@@ -326,13 +326,13 @@ Public Class frmConversione
 
                       If Lung <> "" Then
                         If Val(Lung) > 0 Then
-                          InputFormat.girono_l = Val(Lung)
+                          InputFormat.giorno_l = Val(Lung)
                         End If
                       Else
-                        InputFormat.girono_l = 2
+                        InputFormat.giorno_l = 2
                       End If
-                      InputFormat.girono = Val_in + 1
-                      Val_in = Val_in + InputFormat.girono_l
+                      InputFormat.giorno = Val_in + 1
+                      Val_in = Val_in + InputFormat.giorno_l
                       TroovaInfo = False
                     Case "m"
                       'MESE"
@@ -493,8 +493,8 @@ Public Class frmConversione
 
 
     If cb_forzadata.Checked = False Then
-      If InputFormat.girono_l > 0 Then
-        tmp_val = Mid(line, InputFormat.girono, InputFormat.girono_l)
+      If InputFormat.giorno_l > 0 Then
+        tmp_val = Mid(line, InputFormat.giorno, InputFormat.giorno_l)
       Else
         tmp_val = "01"
       End If
