@@ -251,7 +251,7 @@ Public Class frmConversione
           InputFormat.verso_u = Trim(Mid(xFile(Contatore), 112, 3))
 
           Dim tArrayMask() As Char = Maschera.ToCharArray()
-          Dim TroovaInfo As Boolean = False
+          Dim Percent As Boolean = False
           Dim Lung As String = ""
 
 
@@ -260,9 +260,9 @@ Public Class frmConversione
             ' "%" opens a token, digits and "-" build its length, and the next letter closes it
             ' and names the field.
             If tArrayMask(indice_maschera) = "%" Then
-              TroovaInfo = True
+              Percent = True
             Else
-              If TroovaInfo = True Then
+              If Percent = True Then
                 If IsNumeric(tArrayMask(indice_maschera)) Or tArrayMask(indice_maschera) = "-" Then
                   Lung = Lung & tArrayMask(indice_maschera)
                 Else
@@ -284,7 +284,7 @@ Public Class frmConversione
                       ' column is skipped, then day at 16, month at 18 and year at 20.
                       InputFormat.Cod_term = Val_in + 1
                       Val_in = Val_in + InputFormat.Cod_term_l
-                      TroovaInfo = False
+                      Percent = False
                     Case "i"
                       'Terminale per dispositivo tcp-ip esteso
 
@@ -299,7 +299,7 @@ Public Class frmConversione
                       End If
                       InputFormat.Ind_term = Val_in + 1
                       Val_in = Val_in + InputFormat.Ind_term_l
-                      TroovaInfo = False
+                      Percent = False
                     Case "N", "n"
                       'matricola'
                       If Lung <> "" Then
@@ -313,14 +313,14 @@ Public Class frmConversione
                       End If
                       InputFormat.Badge = Val_in + 1
                       Val_in = Val_in + InputFormat.Badge_l
-                      TroovaInfo = False
+                      Percent = False
                     Case "v"
                       'verso del transito
                       InputFormat.verso = Val_in + 1
                       ' The direction field is as wide as the entry code. An exit code of another
                       ' length can never match in Get_RAW_TMB_LINE.
                       Val_in = Val_in + Microsoft.VisualBasic.Strings.Len(InputFormat.verso_e)
-                      TroovaInfo = False
+                      Percent = False
                     Case "g"
                       'GIORNO "GG"
 
@@ -333,7 +333,7 @@ Public Class frmConversione
                       End If
                       InputFormat.giorno = Val_in + 1
                       Val_in = Val_in + InputFormat.giorno_l
-                      TroovaInfo = False
+                      Percent = False
                     Case "m"
                       'MESE"
                       If Lung <> "" Then
@@ -345,7 +345,7 @@ Public Class frmConversione
                       End If
                       InputFormat.mese = Val_in + 1
                       Val_in = Val_in + InputFormat.mese_l
-                      TroovaInfo = False
+                      Percent = False
                     Case "a"
                       'Anno"
                       If Lung <> "" Then
@@ -359,7 +359,7 @@ Public Class frmConversione
                       If InputFormat.anno_l > 4 Then InputFormat.anno_l = 4
                       InputFormat.anno = Val_in + 1
                       Val_in = Val_in + InputFormat.anno_l
-                      TroovaInfo = False
+                      Percent = False
 
                     Case "H"
                       'ore"
@@ -372,7 +372,7 @@ Public Class frmConversione
                       End If
                       InputFormat.ore = Val_in + 1
                       Val_in = Val_in + InputFormat.ore_l
-                      TroovaInfo = False
+                      Percent = False
                     Case "M"
                       'Minuti"
                       If Lung <> "" Then
@@ -384,7 +384,7 @@ Public Class frmConversione
                       End If
                       InputFormat.min = Val_in + 1
                       Val_in = Val_in + InputFormat.min_l
-                      TroovaInfo = False
+                      Percent = False
                     Case "s"
                       'Secondi"
                       If Lung <> "" Then
@@ -396,7 +396,7 @@ Public Class frmConversione
                       End If
                       InputFormat.sec = Val_in + 1
                       Val_in = Val_in + InputFormat.sec_l
-                      TroovaInfo = False
+                      Percent = False
                     Case "c"
                       'Causale"
                       If Lung <> "" Then
@@ -411,17 +411,17 @@ Public Class frmConversione
 
                       InputFormat.Causale = Val_in + 1
                       Val_in = Val_in + InputFormat.Causale_l
-                      TroovaInfo = False
+                      Percent = False
                     Case "b"
 
                       ' In the input mask %b always skips exactly one column; a length before it
                       ' is ignored.
                       Val_in = Val_in + 1
 
-                      TroovaInfo = False
+                      Percent = False
                   End Select
                   ' Any other letter closes the token too, and takes no column.
-                  TroovaInfo = False
+                  Percent = False
                   Lung = ""
                 End If
               Else
