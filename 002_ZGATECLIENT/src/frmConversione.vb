@@ -600,13 +600,13 @@ Public Class frmConversione
                                 ByVal NR_TERM As String, _
                                 ByVal ID_TERM As String) As String
 
-    Dim ConvertedTMB As String = ""
-    Dim Verso As String = ""
+    Dim Maschera As String = ""
+    Dim Verso_E As String = ""
     Dim Verso_U As String = ""
     Dim Contatore As Integer
     Dim selected_format As String = cb_format_export.Text
     Dim val_out As String
-    Dim MyArray() As String
+    Dim Campi() As String
     Dim indice_maschera As Integer
     Dim Lunghezza As Double
     Dim simbolo As String
@@ -621,21 +621,21 @@ Public Class frmConversione
         If Microsoft.VisualBasic.Strings.Left(xFile(Contatore), (xFile(Contatore) & " ").IndexOf(" ")) = selected_format Then
           ' Only the first format.dat line with this name is used. Its mask is in columns 43-107,
           ' the entry code in 108-110 and the exit code in 112-114.
-          ConvertedTMB = Trim(Microsoft.VisualBasic.Strings.Mid(xFile(Contatore), 43, 65))
-          Verso = Trim(Mid(xFile(Contatore), 108, 3))
+          Maschera = Trim(Microsoft.VisualBasic.Strings.Mid(xFile(Contatore), 43, 65))
+          Verso_E = Trim(Mid(xFile(Contatore), 108, 3))
           Verso_U = Trim(Mid(xFile(Contatore), 112, 3))
           Exit For
         End If
       Next
 
 
-      If ConvertedTMB <> "" Then
+      If Maschera <> "" Then
 
         val_out = ""
-        MyArray = TMB.Split(","c)
+        Campi = TMB.Split(","c)
         ' A line with no comma is not a record. "err" is dropped and anything else is passed
         ' through unchanged.
-        If MyArray.Count = 1 Then
+        If Campi.Count = 1 Then
           If TMB = "err" Then
             Return ""
           Else
@@ -651,7 +651,7 @@ Public Class frmConversione
         'AGGIUNTA 9 AGOSTO 2011
 
 
-        If Integer.Parse(MyArray(5)) = 3 Or Integer.Parse(MyArray(5)) = 7 Then
+        If Integer.Parse(Campi(5)) = 3 Or Integer.Parse(Campi(5)) = 7 Then
           ' Every line containing a comma needs at least seven fields and an integer in field 5,
           ' or the index or Integer.Parse throws. Lines built by Get_RAW_TMB_LINE have nine fields
           ' with field 5 "00" and field 6 "0", so these filters only act on lines that pass
@@ -660,26 +660,26 @@ Public Class frmConversione
         End If
 
 
-        If IsNumeric(MyArray(2)) Then
-          If (Integer.Parse(MyArray(5)) = 11 Or Integer.Parse(MyArray(5)) = 12) And Integer.Parse(MyArray(2)) = 6 Then
+        If IsNumeric(Campi(2)) Then
+          If (Integer.Parse(Campi(5)) = 11 Or Integer.Parse(Campi(5)) = 12) And Integer.Parse(Campi(2)) = 6 Then
             Return ""
           End If
 
-          If Integer.Parse(MyArray(5)) = 33 And Integer.Parse(MyArray(2)) = 5 Then
+          If Integer.Parse(Campi(5)) = 33 And Integer.Parse(Campi(2)) = 5 Then
             Return ""
           End If
         End If
 
-        If Integer.Parse(MyArray(5)) = 60 And Integer.Parse(MyArray(6)) = 1 Then
+        If Integer.Parse(Campi(5)) = 60 And Integer.Parse(Campi(6)) = 1 Then
           Return ""
         End If
 
         ' A record with a field 5 code above 70 leaves val_out empty, and Scrivi_File then writes
         ' nothing.
-        If Integer.Parse(MyArray(5)) <= 70 Then
+        If Integer.Parse(Campi(5)) <= 70 Then
 
           Dim Percent As Boolean = False
-          Dim tArrayMask() As Char = ConvertedTMB.ToCharArray()
+          Dim tArrayMask() As Char = Maschera.ToCharArray()
           Dim Lung As String = ""
           Dim forzaSegno As Boolean = False
           'Selezionato formato esegui : 
@@ -752,13 +752,13 @@ Public Class frmConversione
                       Else
                         ' With no length, %N uses the badge's own length, so numeric badges are
                         ' copied without padding.
-                        Lunghezza = Len(MyArray(4))
+                        Lunghezza = Len(Campi(4))
                       End If
 
                       If forzaSegno Then
-                        val_out = val_out & (Microsoft.VisualBasic.Strings.Left(MyArray(4) & New String("0"c, Lunghezza), Lunghezza))
+                        val_out = val_out & (Microsoft.VisualBasic.Strings.Left(Campi(4) & New String("0"c, Lunghezza), Lunghezza))
                       Else
-                        val_out = val_out & (Microsoft.VisualBasic.Strings.Right(New String("0"c, Lunghezza) & MyArray(4), Lunghezza))
+                        val_out = val_out & (Microsoft.VisualBasic.Strings.Right(New String("0"c, Lunghezza) & Campi(4), Lunghezza))
                       End If
 
                     Case "n"
@@ -775,18 +775,18 @@ Public Class frmConversione
                       End If
 
                       If forzaSegno Then
-                        val_out = val_out & (Microsoft.VisualBasic.Strings.Left(MyArray(4) & New String("0"c, Lunghezza), Lunghezza))
+                        val_out = val_out & (Microsoft.VisualBasic.Strings.Left(Campi(4) & New String("0"c, Lunghezza), Lunghezza))
                       Else
-                        val_out = val_out & (Microsoft.VisualBasic.Strings.Right(New String("0"c, Lunghezza) & MyArray(4), Lunghezza))
+                        val_out = val_out & (Microsoft.VisualBasic.Strings.Right(New String("0"c, Lunghezza) & Campi(4), Lunghezza))
                       End If
 
                     Case "v"
                       ' Only direction "0" writes the exit code. An empty or unknown direction
                       ' writes the entry code.
-                      If MyArray(2) = "0" Then
+                      If Campi(2) = "0" Then
                         val_out = val_out & Verso_U
                       Else
-                        val_out = val_out & Verso
+                        val_out = val_out & Verso_E
                       End If
 
                     Case "g"
@@ -797,7 +797,7 @@ Public Class frmConversione
                       Else
                         Lunghezza = 2
                       End If
-                      val_out = val_out & Mid(MyArray(0), 7, Lunghezza)
+                      val_out = val_out & Mid(Campi(0), 7, Lunghezza)
 
                     Case "m"
                       If Lung <> "" Then
@@ -808,7 +808,7 @@ Public Class frmConversione
                         Lunghezza = 2
                       End If
 
-                      val_out = val_out & Mid(MyArray(0), 5, Lunghezza)
+                      val_out = val_out & Mid(Campi(0), 5, Lunghezza)
 
                     Case "a"
                       If Lung <> "" Then
@@ -823,13 +823,13 @@ Public Class frmConversione
                       ' The date field is YYYYMMDD. %a takes characters 3-4, %4a all four, %3a
                       ' characters 2-4 and %1a the fourth.
                       If Lunghezza = 2 Then
-                        val_out = val_out & Mid(MyArray(0), 3, Lunghezza)
+                        val_out = val_out & Mid(Campi(0), 3, Lunghezza)
                       ElseIf Lunghezza = 4 Then
-                        val_out = val_out & Mid(MyArray(0), 1, Lunghezza)
+                        val_out = val_out & Mid(Campi(0), 1, Lunghezza)
                       ElseIf Lunghezza = 3 Then
-                        val_out = val_out & Mid(MyArray(0), 2, Lunghezza)
+                        val_out = val_out & Mid(Campi(0), 2, Lunghezza)
                       ElseIf Lunghezza = 1 Then
-                        val_out = val_out & Mid(MyArray(0), 4, Lunghezza)
+                        val_out = val_out & Mid(Campi(0), 4, Lunghezza)
                       End If
 
                     Case "D"
@@ -846,21 +846,21 @@ Public Class frmConversione
 
                       ' Lines built by Get_RAW_TMB_LINE always start with four digits, so the
                       ' branches below run only for other input.
-                      If IsNumeric(Microsoft.VisualBasic.Strings.Left(MyArray(0), 4)) Then
+                      If IsNumeric(Microsoft.VisualBasic.Strings.Left(Campi(0), 4)) Then
                         Dim anno As Integer
                         ' The year is counted from 1980. Str puts a leading space before a
                         ' non-negative number, so a 2000 year gives " 20": %2D writes "20" and %3D
                         ' writes " 20".
-                        anno = Val(Microsoft.VisualBasic.Strings.Left(MyArray(0), 4)) - 1980
+                        anno = Val(Microsoft.VisualBasic.Strings.Left(Campi(0), 4)) - 1980
                         val_out = val_out & Microsoft.VisualBasic.Strings.Right(Str(anno), Lunghezza)
                       ElseIf Lunghezza = 2 Then
-                        val_out = val_out & Mid(MyArray(0), 3, Lunghezza)
+                        val_out = val_out & Mid(Campi(0), 3, Lunghezza)
                       ElseIf Lunghezza = 4 Then
-                        val_out = val_out & Mid(MyArray(0), 1, Lunghezza)
+                        val_out = val_out & Mid(Campi(0), 1, Lunghezza)
                       ElseIf Lunghezza = 3 Then
-                        val_out = val_out & Mid(MyArray(0), 2, Lunghezza)
+                        val_out = val_out & Mid(Campi(0), 2, Lunghezza)
                       ElseIf Lunghezza = 1 Then
-                        val_out = val_out & Mid(MyArray(0), 4, Lunghezza)
+                        val_out = val_out & Mid(Campi(0), 4, Lunghezza)
                       End If
 
                     Case "H"
@@ -874,7 +874,7 @@ Public Class frmConversione
                       End If
                       ' The time field is HHMMSS, so hours, minutes and seconds start at
                       ' characters 1, 3 and 5.
-                      val_out = val_out & Mid(MyArray(1), 1, Lunghezza)
+                      val_out = val_out & Mid(Campi(1), 1, Lunghezza)
 
                     Case "M"
                       'minuti (ora legale)'
@@ -885,7 +885,7 @@ Public Class frmConversione
                       Else
                         Lunghezza = 2
                       End If
-                      val_out = val_out & Mid(MyArray(1), 3, Lunghezza)
+                      val_out = val_out & Mid(Campi(1), 3, Lunghezza)
 
                     Case "s"
                       'secondi (ora legale)'
@@ -896,7 +896,7 @@ Public Class frmConversione
                       Else
                         Lunghezza = 2
                       End If
-                      val_out = val_out & Mid(MyArray(1), 5, Lunghezza)
+                      val_out = val_out & Mid(Campi(1), 5, Lunghezza)
                     Case "c"
                       If Lung <> "" Then
                         If Val(Lung) > 0 Then
@@ -910,9 +910,9 @@ Public Class frmConversione
                         Lunghezza = 6
                       End If
                       If forzaSegno Then
-                        val_out = val_out & (Microsoft.VisualBasic.Strings.Left(MyArray(3) & New String("0"c, Lunghezza), Lunghezza))
+                        val_out = val_out & (Microsoft.VisualBasic.Strings.Left(Campi(3) & New String("0"c, Lunghezza), Lunghezza))
                       Else
-                        val_out = val_out & (Microsoft.VisualBasic.Strings.Right(New String("0"c, Lunghezza) & MyArray(3), Lunghezza))
+                        val_out = val_out & (Microsoft.VisualBasic.Strings.Right(New String("0"c, Lunghezza) & Campi(3), Lunghezza))
                       End If
 
                     Case "b"
@@ -941,9 +941,9 @@ Public Class frmConversione
 
                       If forzaSegno Then
                         ' %L writes field 7, which Get_RAW_TMB_LINE always sets to "1".
-                        val_out = val_out & (Microsoft.VisualBasic.Strings.Left(MyArray(7) & New String("0"c, Lunghezza), Lunghezza))
+                        val_out = val_out & (Microsoft.VisualBasic.Strings.Left(Campi(7) & New String("0"c, Lunghezza), Lunghezza))
                       Else
-                        val_out = val_out & (Microsoft.VisualBasic.Strings.Right(New String("0"c, Lunghezza) & MyArray(7), Lunghezza))
+                        val_out = val_out & (Microsoft.VisualBasic.Strings.Right(New String("0"c, Lunghezza) & Campi(7), Lunghezza))
                       End If
 
                   End Select
@@ -990,9 +990,9 @@ Public Class frmConversione
           IN_LETTO = GetINIString("IN", "1", selected_format, System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\tformat.dat")
           OUT_LETTO = GetINIString("OUT", "0", selected_format, System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\tformat.dat")
 
-          MyArray = TMB.Split(","c)
+          Campi = TMB.Split(","c)
           ' A line with no comma is written unchanged in this branch, including "err".
-          If MyArray.Count = 1 Then
+          If Campi.Count = 1 Then
             Return TMB
           End If
 
@@ -1014,44 +1014,44 @@ Public Class frmConversione
                 If (val_out.LastIndexOf("Y") - val_out.IndexOf("Y")) + 1 = 2 Then
                   ' The year is filled only when the run of Y is exactly 2 or 4 long; other runs
                   ' are left as letters.
-                  Mid(val_out, val_out.IndexOf("Y") + 1, 2) = Mid(MyArray(0), 3, 2)
+                  Mid(val_out, val_out.IndexOf("Y") + 1, 2) = Mid(Campi(0), 3, 2)
                 ElseIf (val_out.LastIndexOf("Y") - val_out.IndexOf("Y")) + 1 = 4 Then
-                  Mid(val_out, val_out.IndexOf("Y") + 1, 4) = Microsoft.VisualBasic.Strings.Left(MyArray(0), 4)
+                  Mid(val_out, val_out.IndexOf("Y") + 1, 4) = Microsoft.VisualBasic.Strings.Left(Campi(0), 4)
                 End If
                 If val_out.IndexOf("M") >= 0 Then
-                  Mid(val_out, val_out.IndexOf("M") + 1, val_out.LastIndexOf("M") - val_out.IndexOf("M") + 1) = Mid(MyArray(0), 5, 2)
+                  Mid(val_out, val_out.IndexOf("M") + 1, val_out.LastIndexOf("M") - val_out.IndexOf("M") + 1) = Mid(Campi(0), 5, 2)
                 End If
                 If val_out.IndexOf("D") >= 0 Then
-                  Mid(val_out, val_out.IndexOf("D") + 1, val_out.LastIndexOf("D") - val_out.IndexOf("D") + 1) = Mid(MyArray(0), 7, 2)
+                  Mid(val_out, val_out.IndexOf("D") + 1, val_out.LastIndexOf("D") - val_out.IndexOf("D") + 1) = Mid(Campi(0), 7, 2)
                 End If
               Case 1
                 'Inserimento ore formato legale 
                 If val_out.IndexOf("h") >= 0 Then
-                  Mid(val_out, val_out.IndexOf("h") + 1, val_out.LastIndexOf("h") - val_out.IndexOf("h") + 1) = Mid(MyArray(1), 1, 2)
+                  Mid(val_out, val_out.IndexOf("h") + 1, val_out.LastIndexOf("h") - val_out.IndexOf("h") + 1) = Mid(Campi(1), 1, 2)
                 End If
                 If val_out.IndexOf("m") >= 0 Then
-                  Mid(val_out, val_out.IndexOf("m") + 1, val_out.LastIndexOf("m") - val_out.IndexOf("m") + 1) = Mid(MyArray(1), 3, 2)
+                  Mid(val_out, val_out.IndexOf("m") + 1, val_out.LastIndexOf("m") - val_out.IndexOf("m") + 1) = Mid(Campi(1), 3, 2)
                 End If
                 If val_out.IndexOf("s") >= 0 Then
-                  Mid(val_out, val_out.IndexOf("s") + 1, val_out.LastIndexOf("s") - val_out.IndexOf("s") + 1) = Mid(MyArray(1), 5, 2)
+                  Mid(val_out, val_out.IndexOf("s") + 1, val_out.LastIndexOf("s") - val_out.IndexOf("s") + 1) = Mid(Campi(1), 5, 2)
                 End If
               Case 2
                 'Inserimento verso'
                 If val_out.IndexOf("V") >= 0 Then
                   ' Direction "1" writes the IN value (default "1"); anything else writes OUT
                   ' (default "0").
-                  Mid(val_out, val_out.IndexOf("V") + 1, val_out.LastIndexOf("V") - val_out.IndexOf("V") + 1) = IIf(Mid(MyArray(2), 1, 2) = "1", IN_LETTO, OUT_LETTO)
+                  Mid(val_out, val_out.IndexOf("V") + 1, val_out.LastIndexOf("V") - val_out.IndexOf("V") + 1) = IIf(Mid(Campi(2), 1, 2) = "1", IN_LETTO, OUT_LETTO)
                 End If
               Case 3
                 'Inserimento matricola'
                 If val_out.IndexOf("X") >= 0 Then
                   ' An empty badge fills the whole X run with zeros.
-                  Mid(val_out, val_out.IndexOf("X") + 1, val_out.LastIndexOf("X") - val_out.IndexOf("X") + 1) = IIf(MyArray(4) = "", New String("0"c, val_out.LastIndexOf("X") - val_out.IndexOf("X") + 1), (Microsoft.VisualBasic.Strings.Right(New String("0"c, val_out.LastIndexOf("X") - val_out.IndexOf("X") + 1) & MyArray(4), val_out.LastIndexOf("X") - val_out.IndexOf("X") + 1)))
+                  Mid(val_out, val_out.IndexOf("X") + 1, val_out.LastIndexOf("X") - val_out.IndexOf("X") + 1) = IIf(Campi(4) = "", New String("0"c, val_out.LastIndexOf("X") - val_out.IndexOf("X") + 1), (Microsoft.VisualBasic.Strings.Right(New String("0"c, val_out.LastIndexOf("X") - val_out.IndexOf("X") + 1) & Campi(4), val_out.LastIndexOf("X") - val_out.IndexOf("X") + 1)))
                 End If
               Case 4
                 'Inserimento Causale'
                 If val_out.IndexOf("C") >= 0 Then
-                  Mid(val_out, val_out.IndexOf("C") + 1, val_out.LastIndexOf("C") - val_out.IndexOf("C") + 1) = Microsoft.VisualBasic.Strings.Right(New String("0"c, val_out.LastIndexOf("C") - val_out.IndexOf("C") + 1) & MyArray(3), val_out.LastIndexOf("C") - val_out.IndexOf("C") + 1)
+                  Mid(val_out, val_out.IndexOf("C") + 1, val_out.LastIndexOf("C") - val_out.IndexOf("C") + 1) = Microsoft.VisualBasic.Strings.Right(New String("0"c, val_out.LastIndexOf("C") - val_out.IndexOf("C") + 1) & Campi(3), val_out.LastIndexOf("C") - val_out.IndexOf("C") + 1)
                 End If
             End Select
           Next
