@@ -36,7 +36,7 @@ Public Class frmConversione
   ''' <summary>
   ''' Holds the same lines as Elenco_Formati; every mask lookup reads this copy.
   ''' </summary>
-  Dim xFile() As String
+  Dim Righe_Formati() As String
   Dim InputFormat As Formato
   Dim OutputFormat As Formato
   ''' <summary>
@@ -73,7 +73,7 @@ Public Class frmConversione
     cb_forzadata.Checked = False
 
     If File.Exists(System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\" & "format.dat") Then
-      xFile = System.IO.File.ReadAllLines(System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\" & "format.dat")
+      Righe_Formati = System.IO.File.ReadAllLines(System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\" & "format.dat")
       Elenco_Formati = System.IO.File.ReadAllLines(System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\" & "format.dat")
     End If
 
@@ -241,14 +241,14 @@ Public Class frmConversione
 
     InputFormat = Nothing
     If File.Exists(System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\" & "format.dat") Then
-      For Contatore = 0 To xFile.Count - 1
+      For Contatore = 0 To Righe_Formati.Count - 1
         ' A line matches only if the text before its first space (the whole line if it has none)
         ' equals the combo text, which is its first 10 characters trimmed. A name longer than 10
         ' characters or with an embedded space never matches.
-        If Microsoft.VisualBasic.Strings.Left(xFile(Contatore), (xFile(Contatore) & " ").IndexOf(" ")) = format_name Then
-          Maschera = Microsoft.VisualBasic.Strings.Mid(xFile(Contatore), 43, 65)
-          InputFormat.verso_e = Trim(Mid(xFile(Contatore), 108, 3))
-          InputFormat.verso_u = Trim(Mid(xFile(Contatore), 112, 3))
+        If Microsoft.VisualBasic.Strings.Left(Righe_Formati(Contatore), (Righe_Formati(Contatore) & " ").IndexOf(" ")) = format_name Then
+          Maschera = Microsoft.VisualBasic.Strings.Mid(Righe_Formati(Contatore), 43, 65)
+          InputFormat.verso_e = Trim(Mid(Righe_Formati(Contatore), 108, 3))
+          InputFormat.verso_u = Trim(Mid(Righe_Formati(Contatore), 112, 3))
 
           Dim tArrayMask() As Char = Maschera.ToCharArray()
           Dim Percent As Boolean = False
@@ -617,13 +617,13 @@ Public Class frmConversione
     If File.Exists(System.IO.Path.GetDirectoryName(ZGATE_File_INI) & "\" & "format.dat") Then
       'Il formato di conversione e' contenuto nel file format.dat
       'Estraggo formato data dal file format.dat'
-      For Contatore = 0 To xFile.Count - 1
-        If Microsoft.VisualBasic.Strings.Left(xFile(Contatore), (xFile(Contatore) & " ").IndexOf(" ")) = selected_format Then
+      For Contatore = 0 To Righe_Formati.Count - 1
+        If Microsoft.VisualBasic.Strings.Left(Righe_Formati(Contatore), (Righe_Formati(Contatore) & " ").IndexOf(" ")) = selected_format Then
           ' Only the first format.dat line with this name is used. Its mask is in columns 43-107,
           ' the entry code in 108-110 and the exit code in 112-114.
-          Maschera = Trim(Microsoft.VisualBasic.Strings.Mid(xFile(Contatore), 43, 65))
-          Verso_E = Trim(Mid(xFile(Contatore), 108, 3))
-          Verso_U = Trim(Mid(xFile(Contatore), 112, 3))
+          Maschera = Trim(Microsoft.VisualBasic.Strings.Mid(Righe_Formati(Contatore), 43, 65))
+          Verso_E = Trim(Mid(Righe_Formati(Contatore), 108, 3))
+          Verso_U = Trim(Mid(Righe_Formati(Contatore), 112, 3))
           Exit For
         End If
       Next
