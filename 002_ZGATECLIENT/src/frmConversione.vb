@@ -87,14 +87,14 @@ Public Class frmConversione
 
   End Sub
 
-  Private Sub Carica_Formati(ByVal x As ComboBox, _
+  Private Sub Carica_Formati(ByVal combo As ComboBox, _
                              ByVal elenco_formati() As String)
-    x.Items.Clear()
+    combo.Items.Clear()
     For i As Integer = 0 To elenco_formati.Count - 1
-      x.Items.Add(Trim(Microsoft.VisualBasic.Strings.Left(elenco_formati(i), 10)))
+      combo.Items.Add(Trim(Microsoft.VisualBasic.Strings.Left(elenco_formati(i), 10)))
     Next
     ' Must stay the last item: the export code recognises the native format by the last index.
-    x.Items.Add("Native X1")         'FORMATO NATIVO X1
+    combo.Items.Add("Native X1")         'FORMATO NATIVO X1
   End Sub
 
 
@@ -120,8 +120,8 @@ Public Class frmConversione
                                ByVal e As System.EventArgs) _
                                Handles btn_export.Click
 
-    Dim Name_term As String
-    Dim index_term As Integer
+    Dim Forced_Terminal_nr As String
+    Dim indice_riga As Integer
     Dim ValueToRead() As String
     Dim Converted_TMB As String
     Dim RAW_TMB As String
@@ -137,14 +137,14 @@ Public Class frmConversione
       If cb_format_input.SelectedIndex <> cb_format_input.Items.Count - 1 Then
         Get_Input_Format_Param(cb_format_input.Text)
       End If
-      Name_term = ""
+      Forced_Terminal_nr = ""
       ValueToRead = System.IO.File.ReadAllLines(tb_ofd.Text)
 
       'Estraggo il formato di importazione dal file format.dat'
 
       If cb_forzaTerm.Checked Then
         ' The forced terminal is looked up once and used for every line.
-        Name_term = Get_Forced_Terminal()
+        Forced_Terminal_nr = Get_Forced_Terminal()
       End If
 
       ' One step per input line, including lines that end up dropped, so the bar reaches the end.
@@ -157,10 +157,10 @@ Public Class frmConversione
           If cb_forzaTerm.Checked Then
             ' Get_RAW_TMB_LINE must run before ConvertiFile on each line, because it sets
             ' Terminal_id for that line.
-            For index_term = 0 To ValueToRead.Count - 1
-              RAW_TMB = Get_RAW_TMB_LINE(ValueToRead(index_term))
+            For indice_riga = 0 To ValueToRead.Count - 1
+              RAW_TMB = Get_RAW_TMB_LINE(ValueToRead(indice_riga))
               Converted_TMB = ConvertiFile(RAW_TMB, _
-                                           Name_term, _
+                                           Forced_Terminal_nr, _
                                            Terminal_id)
               If Not Scrivi_File(tb_sfd.Text, Converted_TMB, False) Then Exit For
               Pb.Value += 1
@@ -168,8 +168,8 @@ Public Class frmConversione
               Application.DoEvents()
             Next
           Else
-            For index_term = 0 To ValueToRead.Count - 1
-              RAW_TMB = Get_RAW_TMB_LINE(ValueToRead(index_term))
+            For indice_riga = 0 To ValueToRead.Count - 1
+              RAW_TMB = Get_RAW_TMB_LINE(ValueToRead(indice_riga))
               Converted_TMB = ConvertiFile(RAW_TMB, _
                                            Terminal_nr, _
                                            Terminal_id)
@@ -181,8 +181,8 @@ Public Class frmConversione
 
         Else
           'EXPORT RAW TMB
-          For index_term = 0 To ValueToRead.Count - 1
-            RAW_TMB = Get_RAW_TMB_LINE(ValueToRead(index_term))
+          For indice_riga = 0 To ValueToRead.Count - 1
+            RAW_TMB = Get_RAW_TMB_LINE(ValueToRead(indice_riga))
             If Not Scrivi_File(tb_sfd.Text, RAW_TMB, False) Then Exit For
             Pb.Value += 1
             Application.DoEvents()
@@ -193,10 +193,10 @@ Public Class frmConversione
       Else
         'NATIVO X1 in CUSTOM
 
-        For index_term = 0 To ValueToRead.Count - 1
+        For indice_riga = 0 To ValueToRead.Count - 1
           ' Native lines are passed as they are, with no terminal number or id, and the forced
           ' terminal is not applied on this path.
-          RAW_TMB = ValueToRead(index_term)
+          RAW_TMB = ValueToRead(indice_riga)
           Converted_TMB = ConvertiFile(RAW_TMB, _
                                        "", _
                                        "")
@@ -1092,9 +1092,9 @@ Public Class frmConversione
       Try
         If sFileToWrite <> "" Then
           ' The file is opened in append mode, so an existing output file keeps its earlier lines.
-          Using logFile As New IO.StreamWriter(sFileToWrite, True, System.Text.Encoding.ASCII)
-            logFile.WriteLine(TMB_CONV)
-            logFile.Close()
+          Using outFile As New IO.StreamWriter(sFileToWrite, True, System.Text.Encoding.ASCII)
+            outFile.WriteLine(TMB_CONV)
+            outFile.Close()
             boolDone = True
           End Using
         End If
@@ -1149,18 +1149,18 @@ Public Class frmConversione
   Private Function Get_Forced_Terminal() As String
     'Get_Forced_Terminal
     Dim idx_Name_Term As Integer
-    Dim id_Term As String
+    Dim nr_Term As String
 
     ' "0000" is returned when no terminal name matches. If names repeat, the last match wins.
-    id_Term = "0000"
-    If MAIN.Array_TERM Is Nothing Then Return id_Term
+    nr_Term = "0000"
+    If MAIN.Array_TERM Is Nothing Then Return nr_Term
     For idx_Name_Term = 0 To MAIN.Array_TERM.Count - 1
       If Me.cb_Terminale.Text = MAIN.Array_TERM(idx_Name_Term).Nome_Term Then
-        id_Term = Trim(MAIN.Array_TERM(idx_Name_Term).Nr_Term)
+        nr_Term = Trim(MAIN.Array_TERM(idx_Name_Term).Nr_Term)
       End If
     Next
 
-    Return id_Term
+    Return nr_Term
   End Function
 
   Private Sub btn_exit_Click(ByVal sender As Object, _
