@@ -73,28 +73,25 @@ Public Class frmFormati
         lstTracciati.Columns(0).Text = aLingue(105)
     End Sub
     Private Sub Aggiorna_Lista()
-        If 1 = 1 Then
-            Dim loop1 As Integer
-            Dim itmX As ListViewItem
-            Dim nIndice As Integer
-            ' nIndice stays 0 when nothing is selected, so the first row is selected after the
-            ' rebuild.
-            If lstTracciati.SelectedItems.Count > 0 Then
-                nIndice = lstTracciati.SelectedItems(0).Index
-            End If
-
-            lstTracciati.Items.Clear()
-            If Elenco_Formati Is Nothing Then Exit Sub
-            For loop1 = 0 To Elenco_Formati.Count - 1
-                itmX = lstTracciati.Items.Add(Strings.Left(Elenco_Formati(loop1), 10))
-                ' Holds the array index as text. Edit and delete read it with CInt, and every
-                ' change rebuilds the list, so tags stay in step with positions.
-                itmX.Tag = CStr(loop1)
-                itmX.SubItems.Add(Mid(Elenco_Formati(loop1), 12, 30))
-                If loop1 = nIndice Then itmX.Selected = True
-            Next
-
+        Dim loop1 As Integer
+        Dim itmX As ListViewItem
+        Dim nIndice As Integer
+        ' nIndice stays 0 when nothing is selected, so the first row is selected after the
+        ' rebuild.
+        If lstTracciati.SelectedItems.Count > 0 Then
+            nIndice = lstTracciati.SelectedItems(0).Index
         End If
+
+        lstTracciati.Items.Clear()
+        If Elenco_Formati Is Nothing Then Exit Sub
+        For loop1 = 0 To Elenco_Formati.Count - 1
+            itmX = lstTracciati.Items.Add(Strings.Left(Elenco_Formati(loop1), 10))
+            ' Holds the array index as text. Edit and delete read it with CInt, and every
+            ' change rebuilds the list, so tags stay in step with positions.
+            itmX.Tag = CStr(loop1)
+            itmX.SubItems.Add(Mid(Elenco_Formati(loop1), 12, 30))
+            If loop1 = nIndice Then itmX.Selected = True
+        Next
     End Sub
     Private Sub lstTracciati_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstTracciati.DoubleClick
         If Me.lstTracciati.SelectedItems.Count > 0 Then
@@ -142,7 +139,7 @@ Public Class frmFormati
     End Sub
 
     Private Sub cmdNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNew.Click
-        Dim oFRC As New frmCreaTrc(Elenco_Formati, (-1))
+        Dim oFRC As New frmCreaTrc(Elenco_Formati, -1)
         oFRC.ShowDialog(Me)
         oFRC.Dispose()
         Call Aggiorna_Lista()
