@@ -72,7 +72,6 @@ Public Class frmParametri
                 MsgBox(aLingue(178))
             Else
                 Me.Close()
-                Me.Close()
             End If
             Exit Sub
         Else
