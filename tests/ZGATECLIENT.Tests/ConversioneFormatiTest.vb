@@ -1,4 +1,4 @@
-' Jobs 6-7: Utilità > Conversione File (frmConversione, MAIN's default instance) with the sample's
+' Utilità > Conversione File (frmConversione, MAIN's default instance) with the sample's
 ' formats and "Native X1", and File > Elenco Formati (frmFormati) deleting a format or saving an
 ' empty list.
 Public Class ConversioneFormatiTest
