@@ -1,10 +1,6 @@
 Partial Public Class FrmConfig
     Inherits System.Windows.Forms.Form
 
-#Region "Controlli aggiunti"
-
-#End Region
-
     ''' <summary>
     ''' Closes without writing any of the values entered on this form.
     ''' </summary>
